@@ -1,0 +1,52 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents TimerRefresh As System.Windows.Forms.Timer
+    Friend WithEvents LinkLabelMusterladen As System.Windows.Forms.LinkLabel
+    Friend WithEvents SupportanfrageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LernvideoAnsehenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonLernvideo As System.Windows.Forms.Button
+    Friend WithEvents PanelLinks As System.Windows.Forms.Panel
+    Friend WithEvents PanelMitte As System.Windows.Forms.Panel
+    Friend WithEvents PanelRechts As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButtonSchriftGross As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonSchriftKlein As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonHintergrund As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonBild As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonKartengröße As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonLinks1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonZentriert1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonRechts1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonLinks2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonZentriert2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonRechts2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ButtonMusterLöschen As System.Windows.Forms.Button
+    Friend WithEvents ButtonMusterFarbe As System.Windows.Forms.Button
+    Friend WithEvents ButtonMusterBildStart As System.Windows.Forms.Button
+    Friend WithEvents ButtonDesignStart As System.Windows.Forms.Button
+    Friend WithEvents TextBoxSonstiges As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxSonstiges3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxSonstiges2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxSonstiges4 As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonUpdate As System.Windows.Forms.Button
+    Friend WithEvents ButtonMusterZurücksetzen As System.Windows.Forms.Button
+    Friend WithEvents LabelHelligkeit As System.Windows.Forms.Label
+    Friend WithEvents TrackBarHelligkeit As System.Windows.Forms.TrackBar
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents TrackBarFarbverschiebung As System.Windows.Forms.TrackBar
+    Friend WithEvents LabelTransparenz As System.Windows.Forms.Label
+    Friend WithEvents TrackBarTransparenz As System.Windows.Forms.TrackBar
+    Friend WithEvents PanelTitelAbsender As System.Windows.Forms.Panel
+    Friend WithEvents PanelTitelEinstellungen As System.Windows.Forms.Panel
+    Friend WithEvents ButtonLaden As System.Windows.Forms.Button
+    Friend WithEvents ButtonSpeichernBrief As System.Windows.Forms.Button
+End Class
