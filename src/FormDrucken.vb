@@ -20,7 +20,7 @@ Public Class FormDrucken
                     ' This moves from the Nr element to its text node so that Value holds the
                     ' number. A match only ever sets the flag, and this code never clears it.
                     r.Read()
-                    If r.Value = setting.Rechnungsnummer Then My.Settings.NichtGezahlt = True
+                    If r.Value = My.Settings.Rechnungsnummer Then My.Settings.NichtGezahlt = True
                 End While
             Catch ex As Exception
 
@@ -163,7 +163,7 @@ Public Class FormDrucken
         Next
         ' Horizontal lines every 10 mm across the full page width are drawn after the cards, on
         ' top of them.
-        If My.Settings.DruckStart > 20 And (Val(setting.Rechnungsnummer) < 1030000 Or Val(setting.Rechnungsnummer) > 1040000) Then
+        If My.Settings.DruckStart > 20 And (Val(My.Settings.Rechnungsnummer) < 1030000 Or Val(My.Settings.Rechnungsnummer) > 1040000) Then
 
             For hTrennText As Integer = 10 To 290 Step 10
                 e.Graphics.DrawLine(Pens.Black, 0, hTrennText, 210, hTrennText)

@@ -16,7 +16,7 @@ Public Class FormInfo
 
 
       ' An empty invoice number keeps the designer's shareware text.
-      If setting.Rechnungsnummer <> "" Then Me.LabelRegister.Text = "Vollversion - Rechnungsnummer: " & setting.Rechnungsnummer
+      If My.Settings.Rechnungsnummer <> "" Then Me.LabelRegister.Text = "Vollversion - Rechnungsnummer: " & My.Settings.Rechnungsnummer
 
       ' If the fetch leaves VersionAktuell empty, the whole update section stays hidden.
       If prg.VersionAktuell = "" Then prg.GetUpdate()

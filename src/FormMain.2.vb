@@ -208,8 +208,8 @@ Partial Public Class FormMain
             prg.bildHintergrund = New Bitmap(My.Settings.HintergrundFile)
         End If
 
-        If setting.Rechnungsnummer <> "" Then
-            If prg.Lizenz(setting.Rechnungsnummer, setting.Key, setting.Code) Then
+        If My.Settings.Rechnungsnummer <> "" Then
+            If prg.Lizenz(My.Settings.Rechnungsnummer, My.Settings.Key, My.Settings.Code) Then
                 prg.vollversion = True
                 BestellenToolStripMenuItem.Visible = False
                 FreischaltenToolStripMenuItem.Visible = False
@@ -242,7 +242,7 @@ Partial Public Class FormMain
             ' the twelfth such start onward.
             My.Settings.Programmstart = My.Settings.Programmstart + 1
             If My.Settings.Programmstart > 11 Then
-                If setting.Rechnungsnummer < 1025000.0R Or setting.Rechnungsnummer > 1040000.0R Then
+                If My.Settings.Rechnungsnummer < 1025000.0R Or My.Settings.Rechnungsnummer > 1040000.0R Then
                     MsgBox("Sie haben vermutlich einen illegalen Freischaltecode benutzt. Ihre Daten mit Ihrer IP-Adresse wurden zu SYDENOR-Software gesendet. Wir geben Ihnen 8 Tage Zeit um eine legale Bestellung bei uns aufzugeben, ansonsten leiten wir nach einer Überprüfung der Daten die Informationen der Polizei und unserem Anwalt weiter. Sollten Sie sich für eine legale Bestellung entscheiden, geben Sie bei der Bestellung unter Bemerkung den Code Leg586418468 mit an. Weitere Fragen an info@beispiel-vertrieb.example.")
                     ' End stops the program at once without raising FormClosing, so the counters
                     ' increased above are not saved by My.Settings.Save there.

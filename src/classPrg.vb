@@ -71,8 +71,8 @@ Public Class ClassPrg
         If Not IsNothing(prg.BmpText) Then prg.BmpText.Dispose()
         If Not IsNothing(prg.BmpBack) Then prg.BmpBack.Dispose()
         prg.Zoom = Math.Min((FormMain.PictureBox1.Height - 10) / (My.Settings.Höhe * prg.mmY), (FormMain.PictureBox1.Width - 10) / (My.Settings.Breite * prg.mmX))
-        prg.BmpText = New Bitmap(My.Settings.Breite * prg.mmX * prg.Zoom, My.Settings.Höhe * prg.mmY * prg.Zoom)
-        prg.BmpBack = New Bitmap(My.Settings.Breite * prg.mmX * prg.Zoom, My.Settings.Höhe * prg.mmY * prg.Zoom)
+        prg.BmpText = New Bitmap(CInt(My.Settings.Breite * prg.mmX * prg.Zoom), CInt(My.Settings.Höhe * prg.mmY * prg.Zoom))
+        prg.BmpBack = New Bitmap(CInt(My.Settings.Breite * prg.mmX * prg.Zoom), CInt(My.Settings.Höhe * prg.mmY * prg.Zoom))
     End Sub
 
     Public Sub createVisitenkarte()
@@ -1212,7 +1212,7 @@ Public Class ClassPrg
 
                 If verschieben = 3 Then
                     If Not IsNothing(bmpverschieben) Then bmpverschieben.Dispose()
-                    bmpverschieben = New Bitmap(recBild.Width * prg.mmX * prg.Zoom, recBild.Height * prg.mmY * prg.Zoom)
+                    bmpverschieben = New Bitmap(CInt(recBild.Width * prg.mmX * prg.Zoom), CInt(recBild.Height * prg.mmY * prg.Zoom))
                     Drawing.Graphics.FromImage(prg.bmpverschieben).DrawImage(prg.Bild, New Rectangle(0, 0, bmpverschieben.Width, bmpverschieben.Height))
                 Else
                     If My.Settings.BildTransparent = True Then
@@ -1308,7 +1308,7 @@ Public Class ClassPrg
 
         If verschieben <> 3 Then
             If Not IsNothing(bmpverschieben) Then bmpverschieben.Dispose()
-            bmpverschieben = New Bitmap(My.Settings.Breite * prg.mmX * prg.Zoom, My.Settings.Höhe * prg.mmY * prg.Zoom)
+            bmpverschieben = New Bitmap(CInt(My.Settings.Breite * prg.mmX * prg.Zoom), CInt(My.Settings.Höhe * prg.mmY * prg.Zoom))
         End If
         Dim gr2 As Graphics = Drawing.Graphics.FromImage(prg.bmpverschieben)
         gr2.PageUnit = GraphicsUnit.Millimeter
@@ -1571,7 +1571,7 @@ Public Class ClassPrg
         If verhältnis < verhältnis2 Then
             Dim bmp As New Bitmap(image.Width, image.Width / verhältnis2, Imaging.PixelFormat.Format24bppRgb)
             Dim gr As Graphics = Drawing.Graphics.FromImage(bmp)
-            gr.DrawImage(image, -((image.Height - bmp.Height) \ 2), image.Width, image.Height)
+            gr.DrawImage(image, 0, -((image.Height - bmp.Height) \ 2), image.Width, image.Height)
             Return bmp
         ElseIf verhältnis > verhältnis2 Then
             Dim bmp As New Bitmap(image.Height * verhältnis2, image.Height, Imaging.PixelFormat.Format24bppRgb)
@@ -1670,7 +1670,7 @@ Public Class ClassPrg
                 My.Settings.NichtGezahlt = False
                 While R2.ReadToFollowing("Nr") = True
                     R2.Read()
-                    If R2.Value = setting.Rechnungsnummer Then
+                    If R2.Value = My.Settings.Rechnungsnummer Then
                         My.Settings.NichtGezahlt = True
                     End If
                 End While

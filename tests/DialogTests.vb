@@ -1,0 +1,85 @@
+Imports WelnoVio
+
+Public Class DialogTests
+
+    <Fact>
+    Public Sub FreischaltenMitFalschemSchlüsselBleibtShareware()
+        Ui.Run(Sub()
+                   Dim form = Ui.Starte()
+                   Dim meldungen As New List(Of String)
+                   For Each daten As String() In {New String() {"1030001", "X1", "ABCDEF12"}, New String() {"", "X1", "ABCDEF12"}}
+                       Ui.Antworte(Function(f) TypeOf f Is FormBestellen,
+                                   Sub(f)
+                                       Dim b = CType(f, FormBestellen)
+                                       b.TextBoxRechnungsnummer.Text = daten(0)
+                                       b.TextBoxCode.Text = daten(1)
+                                       b.TextBoxKey.Text = daten(2)
+                                       Ui.Antworte(Function(m) m.Text = "Freischalten", Sub(m)
+                                                                                            meldungen.Add(String.Join(" ", Ui.Alle(m).ConvertAll(Function(c) c.Text)))
+                                                                                            Ui.Klicke(m, "OK")
+                                                                                        End Sub)
+                                       b.ButtonFreischalten.PerformClick()
+                                       b.Close()
+                                   End Sub)
+                       form.ButtonBestellen.PerformClick()
+                   Next
+                   Assert.Equal(2, meldungen.Count)
+                   Assert.False(prg.vollversion)
+                   Assert.Equal("", WelnoVio.My.MySettings.Default.Key)
+                   Assert.True(form.BestellenToolStripMenuItem.Available)
+                   Assert.True(form.FreischaltenToolStripMenuItem.Available)
+                   Assert.True(form.ButtonBestellen.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NeuereVersionZeigtUpdateDialogBeimStart()
+        Ui.Run(Sub()
+                   Dim text As String = ""
+                   Dim laden As Boolean
+                   Ui.Antworte(Function(f) TypeOf f Is FormUpdate, Sub(f)
+                                                                       text = CType(f, FormUpdate).LabelUpdate.Text
+                                                                       laden = CType(f, FormUpdate).ButtonLaden.Visible
+                                                                       f.Close()
+                                                                   End Sub)
+                   WelnoVio.My.MySettings.Default.Reset()
+                   WelnoVio.My.MySettings.Default.UpdateVorhanden = "9.1"
+                   Dim form = Ui.Starte(False)
+                   Assert.Contains("9.1", text)
+                   Assert.True(laden)
+                   Assert.True(form.ButtonUpdate.Visible)
+                   Assert.Equal(1, WelnoVio.My.MySettings.Default.UpdateZähler)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BeendenFragtNachMeinungBisNichtMehrAnzeigen()
+        Ui.Run(Sub()
+                   Dim gezeigt As New List(Of String)
+                   Dim antwort As Action(Of Form) = Sub(f)
+                                                        gezeigt.Add(f.GetType().Name)
+                                                        If TypeOf f Is FrmMeinung Then
+                                                            CType(f, FrmMeinung).CheckBoxNichtMehrAnzeigen.Checked = True
+                                                            Ui.Antworte(Function(w) TypeOf w Is FormWerbung, Sub(w)
+                                                                                                                 gezeigt.Add(w.GetType().Name)
+                                                                                                                 w.Close()
+                                                                                                             End Sub)
+                                                        End If
+                                                        f.Close()
+                                                    End Sub
+                   Dim form = Ui.Starte()
+                   Ui.Antworte(Function(f) TypeOf f Is FrmMeinung OrElse TypeOf f Is FormWerbung, antwort)
+                   form.Close()
+                   Assert.Equal({"FrmMeinung", "FormWerbung"}, gezeigt.ToArray())
+                   Assert.True(WelnoVio.My.MySettings.Default.DialogMeinung)
+
+                   gezeigt.Clear()
+                   form = WelnoVio.My.MyProject.Forms.FormMain
+                   form.Show()
+                   Ui.Antworte(Function(f) TypeOf f Is FrmMeinung OrElse TypeOf f Is FormWerbung, antwort)
+                   form.Close()
+                   Assert.Equal({"FormWerbung"}, gezeigt.ToArray())
+               End Sub)
+    End Sub
+
+End Class
