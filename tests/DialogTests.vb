@@ -33,7 +33,7 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub NeuereVersionZeigtUpdateDialogBeimStart()
+    Public Sub UpdateDialogUnterscheidetNeueVonAktuellerVersion()
         Ui.Run(Sub()
                    Dim text As String = ""
                    Dim laden As Boolean
@@ -49,6 +49,16 @@ Public Class DialogTests
                    Assert.True(laden)
                    Assert.True(form.ButtonUpdate.Visible)
                    Assert.Equal(1, WelnoVio.My.MySettings.Default.UpdateZähler)
+
+                   WelnoVio.My.MySettings.Default.UpdateVorhanden = ""
+                   Ui.Antworte(Function(f) TypeOf f Is FormUpdate, Sub(f)
+                                                                       text = CType(f, FormUpdate).LabelUpdate.Text
+                                                                       laden = CType(f, FormUpdate).ButtonLaden.Visible
+                                                                       f.Close()
+                                                                   End Sub)
+                   form.ButtonUpdate.PerformClick()
+                   Assert.Contains("ist aktuell", text)
+                   Assert.False(laden)
                End Sub)
     End Sub
 

@@ -63,6 +63,17 @@ Public Module Ui
         Throw New Exception("no button " & text & " on " & f.Text)
     End Sub
 
+    ''' <summary>Answers Mono's file dialog as a user does: types the path, clicks Open or Save.</summary>
+    Public Sub WähleDatei(ByVal f As Form, ByVal pfad As String)
+        For Each c As Control In Alle(f)
+            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then
+                c.Text = pfad
+                Exit For
+            End If
+        Next
+        Klicke(f, f.Text)
+    End Sub
+
     Public Function Alle(ByVal c As Control) As List(Of Control)
         Dim liste As New List(Of Control)
         For Each k As Control In c.Controls
