@@ -342,10 +342,10 @@ Partial Public Class FormMain
 
 
                     Else
-                        ' Files older than version 5 embed no images. The background is then
-                        ' loaded from the stored path, but only if that file still exists.
+                        ' Files older than version 5 embed no images. The picture is then
+                        ' loaded from its stored path, but only if that file still exists.
                         If My.Settings.Bildpfad <> "" Then
-                            If IO.File.Exists(My.Settings.Bildpfad) Then prg.bildHintergrund = System.Drawing.Image.FromFile(My.Settings.Bildpfad)
+                            If IO.File.Exists(My.Settings.Bildpfad) Then prg.Bild = System.Drawing.Image.FromFile(My.Settings.Bildpfad)
                         End If
 
 

@@ -5,6 +5,15 @@ Imports WelnoVio
 ''' der Karte, Muster- und Schnittleiste, Regler, Kartengröße, Speichern, Laden und Info.
 ''' </summary>
 Public Class HauptfensterTests
+    Implements IDisposable
+
+    ''' <summary>Die Bilder und das Ziehen hängen an prg, nicht an den Einstellungen: nach jedem Test wieder leer.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Ui.Run(Sub()
+                   prg.Bild = Nothing : prg.bildMuster = Nothing : prg.bildHintergrund = Nothing
+                   prg.verschieben = 0
+               End Sub)
+    End Sub
 
     Private Shared ReadOnly Property Einst As WelnoVio.My.MySettings
         Get
@@ -59,7 +68,7 @@ Public Class HauptfensterTests
     End Function
 
     ''' <summary>Beantwortet den Dateidialog wie ein Anwender: Dateiname eintippen, Speichern oder Öffnen.</summary>
-    Private Shared Sub Datei(ByVal knopf As String, ByVal pfad As String)
+    Private Shared Sub Dateidialog(ByVal knopf As String, ByVal pfad As String)
         Ui.Antworte(Function(f) f.GetType().Name = "DialogForm",
                     Sub(f)
                         For Each c In Ui.Alle(f)
@@ -325,6 +334,147 @@ Public Class HauptfensterTests
                    Assert.Equal({85.0F, 54.0F, 4.0F, 20.0F}, {Einst.Breite, Einst.Höhe, Einst.Textrand, Einst.Bildgröße})
                    Assert.Equal({15.0F, 10.0F, 10.0F, 0.0F}, {Einst.SeiteRandLinks, Einst.SeiteRandOben, Einst.SeiteAbstandRechts, Einst.SeiteAbstandUnten})
                    Assert.False(Einst.Schnittmarken)
+               End Sub)
+    End Sub
+
+    ''' <summary>Einstellungen, die nicht in der Entwurfsdatei stehen.</summary>
+    Private Shared ReadOnly NichtInDerDatei As String() = {"Code", "DialogMeinung", "DruckStart", "Key", "NichtGezahlt", "ProgrammStartAnzahl",
+        "Programmstart", "Rechnungsnummer", "UpdatePfad", "UpdateVorhanden", "UpdateZähler", "Verzeichnis"}
+
+    Private Shared Function Wert(ByVal v As Object) As String
+        If TypeOf v Is Color Then Return CType(v, Color).ToArgb().ToString()
+        If TypeOf v Is Font Then Return CType(v, Font).Name & "|" & CType(v, Font).Size & "|" & CType(v, Font).Style.ToString()
+        Return Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    Private Shared Function Entwurf() As Dictionary(Of String, String)
+        Dim d As New Dictionary(Of String, String)
+        For Each p In GetType(WelnoVio.My.MySettings).GetProperties()
+            If p.CanWrite AndAlso p.GetIndexParameters().Length = 0 AndAlso p.DeclaringType Is GetType(WelnoVio.My.MySettings) AndAlso Array.IndexOf(NichtInDerDatei, p.Name) < 0 Then
+                d(p.Name) = Wert(p.GetValue(Einst))
+            End If
+        Next
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub SpeichernUndLadenBringenDenEntwurfFeldFürFeldZurück()
+        Ui.Run(Sub()
+                   Dim form = Ui.Starte()
+                   'jedes Feld der Datei bekommt einen eigenen Wert, der nicht sein Standard ist
+                   Dim n As Integer = 0
+                   For Each name In Entwurf().Keys
+                       Dim p = GetType(WelnoVio.My.MySettings).GetProperty(name)
+                       n += 1
+                       Dim v As Object = p.GetValue(Einst)
+                       If TypeOf v Is String Then v = name & n
+                       If TypeOf v Is Single Then v = n / 4.0F + 0.25F
+                       If TypeOf v Is Integer Then v = n Mod 4
+                       If TypeOf v Is Boolean Then v = Not CBool(v)
+                       If TypeOf v Is Color Then v = Color.FromArgb(200, n, 255 - n, n * 7 Mod 256)
+                       If TypeOf v Is Font Then v = New Font(FontFamily.GenericSansSerif, 5 + n / 8.0F, CType(n Mod 16, FontStyle))
+                       p.SetValue(Einst, v)
+                   Next
+                   Einst.Breite = 90 : Einst.Höhe = 50 : Einst.Textrand = 3 : Einst.Bildgröße = 15
+                   Einst.MusterBild = 1 : Einst.MusterSchnitt = 17 : Einst.Textausrichtung = 5 : Einst.HintergrundArt = 3 : Einst.Musterart = 3
+                   Einst.MusterHelligkeit = 0.7 : Einst.MusterTransparenz = 30 : Einst.MusterFarbverschiebung = 40
+                   prg.Bild = Farbbild(30, 20, Color.Red)
+                   prg.bildMuster = Farbbild(24, 24, Color.Lime)
+                   prg.bildHintergrund = Farbbild(40, 10, Color.Blue)
+                   Dim gespeichert = Entwurf()
+                   Dim datei = IO.Path.Combine(Ordner(), "rund.Fixvis")
+                   IO.File.Delete(datei)
+                   Dateidialog("Save", datei)
+                   form.SpeichernToolStripMenuItem.PerformClick()
+                   Assert.Equal(Ordner(), Einst.Verzeichnis)
+
+                   Einst.Reset()
+                   Einst.MusterBild = 0
+                   prg.Bild = Nothing : prg.bildMuster = Nothing : prg.bildHintergrund = Nothing
+                   Dateidialog("Open", datei)
+                   form.LadenToolStripMenuItem.PerformClick()
+
+                   Dim geladen = Entwurf()
+                   Dim anders As New List(Of String)
+                   For Each name In gespeichert.Keys
+                       If gespeichert(name) <> geladen(name) Then anders.Add(name & ": " & gespeichert(name) & " / " & geladen(name))
+                   Next
+                   Assert.Empty(anders)
+                   Assert.Equal({7, 30, 40}, {form.TrackBarHelligkeit.Value, form.TrackBarTransparenz.Value, form.TrackBarFarbverschiebung.Value})
+                   For Each bild In {New Object() {prg.Bild, 30, 20, Color.Red}, New Object() {prg.bildMuster, 24, 24, Color.Lime}, New Object() {prg.bildHintergrund, 40, 10, Color.Blue}}
+                       Dim b As New Bitmap(CType(bild(0), Image))
+                       Assert.Equal({bild(1), bild(2)}, {b.Width, b.Height})
+                       Dim mitte = b.GetPixel(b.Width \ 2, b.Height \ 2), soll = CType(bild(3), Color)
+                       Assert.True(Math.Abs(CInt(mitte.R) - soll.R) + Math.Abs(CInt(mitte.G) - soll.G) + Math.Abs(CInt(mitte.B) - soll.B) < 60, mitte.ToString())
+                   Next
+               End Sub)
+    End Sub
+
+    ''' <summary>Schreibt den Teil einer Entwurfsdatei, den alle Fassungen gemeinsam haben, bis zur Versionsangabe.</summary>
+    Private Shared Sub AlterEntwurf(ByVal datei As String, ByVal bildpfad As String, ByVal musterBild As Integer, ByVal version As String)
+        Using w As New IO.BinaryWriter(IO.File.Create(datei))
+            w.Write(22.0F) : w.Write(bildpfad) : w.Write(80.0F) : w.Write(0.0F) : w.Write(0.0F)
+            w.Write("Fax alt") : w.Write("Alte Firma")
+            For Each schrift In {"Alte Schrift", "Kleine alte Schrift"}
+                w.Write(FontFamily.GenericSerif.Name) : w.Write(12.0F) : w.Write(True) : w.Write(False) : w.Write(False) : w.Write(False)
+            Next
+            w.Write(Color.Gold.ToArgb()) : w.Write(52.0F) : w.Write("www.alt.example") : w.Write("alt@alt.example") : w.Write("Mobil alt")
+            w.Write(musterBild) : w.Write(1.2F) : w.Write(5) : w.Write(9.0F) : w.Write("Name alt") : w.Write("Ort alt") : w.Write(False)
+            w.Write(11.0F) : w.Write(3.0F) : w.Write(14.0F) : w.Write(8.0F) : w.Write("Straße alt") : w.Write("Telefon alt") : w.Write(3)
+            w.Write(Color.Navy.ToArgb()) : w.Write(Color.Maroon.ToArgb()) : w.Write(5.0F) : w.Write(0.5F) : w.Write(0.5F) : w.Write("Zusatz alt")
+            w.Write(version)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AlterEntwurfLädtMitDenVorgabenUndSeinemBild()
+        Ui.Run(Sub()
+                   Dim form = Ui.Starte()
+                   Dim bildpfad = IO.Path.Combine(Ordner(), "altbild.png")
+                   Farbbild(16, 12, Color.Red).Save(bildpfad, Imaging.ImageFormat.Png)
+                   Dim datei = IO.Path.Combine(Ordner(), "alt.Fixvis")
+                   AlterEntwurf(datei, bildpfad, 99, "2.1")
+                   Einst.HintergrundArt = 2 : Einst.FontFarbverlauf = True : Einst.FontKleinFarbverlauf = True : Einst.FontSchatten = True
+                   Einst.FontKleinSchatten = True : Einst.Autoausrichtung = False : Einst.BildTransparent = True : Einst.BildAutogröße = False
+                   Einst.FreierText1 = "bleibt nicht"
+                   Dateidialog("Open", datei)
+                   form.ButtonLaden.PerformClick()
+                   Assert.Equal({"Alte Firma", "Zusatz alt", "www.alt.example"}, {Einst.Firma, Einst.Zusatz, Einst.Homepage})
+                   Assert.Equal({80.0F, 52.0F, 5.0F, 22.0F}, {Einst.Breite, Einst.Höhe, Einst.Textrand, Einst.Bildgröße})
+                   Assert.Equal({0, 5, 3}, {Einst.MusterBild, Einst.MusterSchnitt, Einst.Textausrichtung})
+                   Assert.Equal(0, Einst.HintergrundArt)
+                   Assert.Equal({False, False, False, False, True, False, True},
+                                {Einst.FontFarbverlauf, Einst.FontKleinFarbverlauf, Einst.FontSchatten, Einst.FontKleinSchatten, Einst.Autoausrichtung, Einst.BildTransparent, Einst.BildAutogröße})
+                   Assert.Equal("", Einst.FreierText1)
+                   Assert.Equal(12, form.TrackBarHelligkeit.Value)
+                   Assert.Equal({16, 12}, {prg.Bild.Width, prg.Bild.Height})
+                   Assert.Null(prg.bildHintergrund)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AbgeschnittenerEntwurfMeldetSichUndBehältDasGelesene()
+        Ui.Run(Sub()
+                   Dim form = Ui.Starte()
+                   Dim datei = IO.Path.Combine(Ordner(), "kurz.Fixvis")
+                   AlterEntwurf(datei, "", 1, "5.03")
+                   Using w As New IO.BinaryWriter(IO.File.Open(datei, IO.FileMode.Append))
+                       w.Write("Hinter")
+                   End Using
+                   Einst.HintergrundFile = "vorher"
+                   Einst.FontFarbverlaufFarbe = Color.Pink
+                   Dim meldung As String = ""
+                   Ui.Antworte(Function(f) f.GetType().Name = "MessageBoxForm", Sub(f)
+                                                                                    meldung = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)
+                                                                                    Ui.Klicke(f, "OK")
+                                                                                End Sub)
+                   Dateidialog("Open", datei)
+                   form.ButtonLaden.PerformClick()
+                   Assert.StartsWith("Fehler beim Laden: ", meldung)
+                   Assert.Equal({"Alte Firma", "Zusatz alt", "Hinter"}, {Einst.Firma, Einst.Zusatz, Einst.HintergrundFile})
+                   Assert.Equal(Color.Pink.ToArgb(), Einst.FontFarbverlaufFarbe.ToArgb())
+                   Assert.Equal(1, Einst.MusterBild)
+                   Assert.Equal(12, form.TrackBarHelligkeit.Value)
                End Sub)
     End Sub
 
