@@ -368,7 +368,11 @@ Partial Public Class FormMain
                 MessageBox.Show(ex.Message)
             End Try
             ' Redrawing runs even after a load error, so the partly loaded settings are what is
-            ' shown.
+            ' shown. The bound text fields read them again first, since Mono does not pass a
+            ' changed setting on to its binding.
+            For Each feld As TextBox In New TextBox() {TextBoxFirma, TextBoxName, TextBoxZusatz, TextBoxStraße, TextBoxOrt, TextBoxTelefon, TextBoxMobil, TextBoxFax, TextBoxMail, TextBoxHomepage, TextBoxSonstiges, TextBoxSonstiges2, TextBoxSonstiges3, TextBoxSonstiges4, TextBoxFreierText1, TextBoxFreierText2, TextBoxFreierText3}
+                feld.DataBindings("Text").ReadValue()
+            Next
             Me.Refresh()
             PanelMusterBild.Invalidate()
             PanelMusterSchnitt.Invalidate()

@@ -400,6 +400,7 @@ Public Class HauptfensterTests
                        If gespeichert(name) <> geladen(name) Then anders.Add(name & ": " & gespeichert(name) & " / " & geladen(name))
                    Next
                    Assert.Empty(anders)
+                   Assert.Equal({Einst.Firma, Einst.Ort, Einst.FreierText2}, {form.TextBoxFirma.Text, form.TextBoxOrt.Text, form.TextBoxFreierText2.Text})
                    Assert.Equal({7, 30, 40}, {form.TrackBarHelligkeit.Value, form.TrackBarTransparenz.Value, form.TrackBarFarbverschiebung.Value})
                    For Each bild In {New Object() {prg.Bild, 30, 20, Color.Red}, New Object() {prg.bildMuster, 24, 24, Color.Lime}, New Object() {prg.bildHintergrund, 40, 10, Color.Blue}}
                        Dim b As New Bitmap(CType(bild(0), Image))
