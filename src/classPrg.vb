@@ -1604,7 +1604,9 @@ Public Class ClassPrg
         Dim leseEinstellungen As New Xml.XmlReaderSettings
         leseEinstellungen.DtdProcessing = Xml.DtdProcessing.Prohibit
         Try
-            dokument.Load(Xml.XmlReader.Create("http://updates.example/download/version.xml", leseEinstellungen))
+            Using leser As Xml.XmlReader = Xml.XmlReader.Create("http://updates.example/download/version.xml", leseEinstellungen)
+                dokument.Load(leser)
+            End Using
             r = New Xml.XmlNodeReader(dokument)
             Dim strSuche As String = My.Settings.Programmname
             For i As Integer = 1 To Len(My.Settings.Programmversion)

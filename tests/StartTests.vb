@@ -11,6 +11,7 @@ Public Class StartTests
                                                                       frage = f.Text
                                                                       Ui.Klicke(f, "No")
                                                                   End Sub)
+                   WelnoVio.My.MyProject.Forms.FormMain = Nothing
                    Dim form = WelnoVio.My.MyProject.Forms.FormMain
                    form.Show()
                    Application.DoEvents()

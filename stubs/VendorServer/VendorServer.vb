@@ -24,7 +24,9 @@ Module VendorServer
             Using verbindung
                 Dim strom As Net.Sockets.NetworkStream = verbindung.GetStream()
                 Dim leser As New IO.StreamReader(strom, Text.Encoding.ASCII)
-                Dim teile As String() = leser.ReadLine().Split(" "c)
+                Dim zeile As String = leser.ReadLine()
+                If zeile Is Nothing Then Return
+                Dim teile As String() = zeile.Split(" "c)
                 Do While leser.ReadLine() <> ""
                 Loop
 
