@@ -111,6 +111,7 @@ Public Class DownloadTests
                        Assert.Contains("Neu in 6.1", gesehen(0))
 
                        ' Shareware compares the upgrade version: a newer full version alone is no update.
+                       ' Seen only when this fifth fetch of the run comes through as the first did.
                        anbieter.Lege(Versionsdatei, Versionen("9.0", "5.03"))
                        form = Ui.Starte(False)
                        Assert.Equal(3, gesehen.Count)
