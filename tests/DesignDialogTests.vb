@@ -123,7 +123,7 @@ Public Class DesignDialogTests
                                     form.ToolStripButtonBild.PerformClick()
                                 End Sub
                    dialog(Sub(b)
-                              Ui.Antworte(Function(f) f.Text = "Open", Sub(f) Ui.WähleDatei(f, datei))
+                              Ui.WähleDatei("Open", datei)
                               b.ButtonWählen.PerformClick()
                           End Sub)
                    Assert.Equal(datei, WelnoVio.My.MySettings.Default.Bildpfad)

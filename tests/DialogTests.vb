@@ -92,4 +92,28 @@ Public Class DialogTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub HilfeÖffnetDieHilfedateiImHilfeprogramm()
+        Ui.Run(Sub()
+                   Dim form = Ui.Starte()
+                   'Mono startet das Hilfeprogramm aus MONO_HELP_VIEWER; dieses schreibt auf, was es öffnen soll
+                   Dim protokoll = IO.Path.Combine(IO.Path.GetTempPath(), "welnovio-hilfe.txt")
+                   Dim programm = IO.Path.Combine(IO.Path.GetTempPath(), "welnovio-hilfe.sh")
+                   IO.File.Delete(protokoll)
+                   IO.File.WriteAllText(programm, "#!/bin/sh" & vbLf & "echo ""$@"" > " & protokoll & vbLf)
+                   Process.Start("chmod", "+x " & programm).WaitForExit()
+                   Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", programm)
+                   Try
+                       form.HilfeToolStripMenuItem1.PerformClick()
+                       For i As Integer = 1 To 50
+                           If IO.File.Exists(protokoll) Then Exit For
+                           Threading.Thread.Sleep(100)
+                       Next
+                   Finally
+                       Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Nothing)
+                   End Try
+                   Assert.Equal("hilfe.chm", IO.File.ReadAllText(protokoll).Trim())
+               End Sub)
+    End Sub
+
 End Class

@@ -67,17 +67,6 @@ Public Class HauptfensterTests
         Return b
     End Function
 
-    ''' <summary>Beantwortet den Dateidialog wie ein Anwender: Dateiname eintippen, Speichern oder Öffnen.</summary>
-    Private Shared Sub Dateidialog(ByVal knopf As String, ByVal pfad As String)
-        Ui.Antworte(Function(f) f.GetType().Name = "DialogForm",
-                    Sub(f)
-                        For Each c In Ui.Alle(f)
-                            If c.GetType() Is GetType(ComboBox) AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = pfad
-                        Next
-                        Ui.Klicke(f, knopf)
-                    End Sub)
-    End Sub
-
     Private Shared Function Ordner() As String
         Dim o = IO.Path.Combine(IO.Path.GetTempPath(), "WelnoVioTests")
         IO.Directory.CreateDirectory(o)
@@ -384,14 +373,14 @@ Public Class HauptfensterTests
                    Dim gespeichert = Entwurf()
                    Dim datei = IO.Path.Combine(Ordner(), "rund.Fixvis")
                    IO.File.Delete(datei)
-                   Dateidialog("Save", datei)
+                   Ui.WähleDatei("Save", datei)
                    form.SpeichernToolStripMenuItem.PerformClick()
                    Assert.Equal(Ordner(), Einst.Verzeichnis)
 
                    Einst.Reset()
                    Einst.MusterBild = 0
                    prg.Bild = Nothing : prg.bildMuster = Nothing : prg.bildHintergrund = Nothing
-                   Dateidialog("Open", datei)
+                   Ui.WähleDatei("Open", datei)
                    form.LadenToolStripMenuItem.PerformClick()
 
                    Dim geladen = Entwurf()
@@ -438,7 +427,7 @@ Public Class HauptfensterTests
                    Einst.HintergrundArt = 2 : Einst.FontFarbverlauf = True : Einst.FontKleinFarbverlauf = True : Einst.FontSchatten = True
                    Einst.FontKleinSchatten = True : Einst.Autoausrichtung = False : Einst.BildTransparent = True : Einst.BildAutogröße = False
                    Einst.FreierText1 = "bleibt nicht"
-                   Dateidialog("Open", datei)
+                   Ui.WähleDatei("Open", datei)
                    form.ButtonLaden.PerformClick()
                    Assert.Equal({"Alte Firma", "Zusatz alt", "www.alt.example"}, {Einst.Firma, Einst.Zusatz, Einst.Homepage})
                    Assert.Equal({80.0F, 52.0F, 5.0F, 22.0F}, {Einst.Breite, Einst.Höhe, Einst.Textrand, Einst.Bildgröße})
@@ -469,7 +458,7 @@ Public Class HauptfensterTests
                                                                                     meldung = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f)
                                                                                     Ui.Klicke(f, "OK")
                                                                                 End Sub)
-                   Dateidialog("Open", datei)
+                   Ui.WähleDatei("Open", datei)
                    form.ButtonLaden.PerformClick()
                    Assert.StartsWith("Fehler beim Laden: ", meldung)
                    Assert.Equal({"Alte Firma", "Zusatz alt", "Hinter"}, {Einst.Firma, Einst.Zusatz, Einst.HintergrundFile})

@@ -63,15 +63,15 @@ Public Module Ui
         Throw New Exception("no button " & text & " on " & f.Text)
     End Sub
 
-    ''' <summary>Answers Mono's file dialog as a user does: types the path, clicks Open or Save.</summary>
-    Public Sub WähleDatei(ByVal f As Form, ByVal pfad As String)
-        For Each c As Control In Alle(f)
-            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then
-                c.Text = pfad
-                Exit For
-            End If
-        Next
-        Klicke(f, f.Text)
+    ''' <summary>Answers the next file dialog as a user does: types the path, clicks Open or Save.</summary>
+    Public Sub WähleDatei(ByVal knopf As String, ByVal pfad As String)
+        Antworte(Function(f) f.GetType().Name = "DialogForm",
+                 Sub(f)
+                     For Each c As Control In Alle(f)
+                         If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = pfad
+                     Next
+                     Klicke(f, knopf)
+                 End Sub)
     End Sub
 
     Public Function Alle(ByVal c As Control) As List(Of Control)
