@@ -42,7 +42,7 @@ Module VendorServer
                     inhalt = IO.File.ReadAllBytes(datei)
                     status = "200 OK"
                 End If
-                Dim kopf As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Length: " & inhalt.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+                Dim kopf As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Length: " & inhalt.Length & vbCrLf & "Connection: close" & vbCrLf & "Proxy-Connection: close" & vbCrLf & vbCrLf)
                 strom.Write(kopf, 0, kopf.Length)
                 strom.Write(inhalt, 0, inhalt.Length)
             End Using
