@@ -30,4 +30,38 @@ Public Class StartTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ZweiterStartBehältDieVorgabenDerNieGeändertenEinstellungen()
+        ' Each start in an AppDomain of its own, which reads the settings anew from a folder that starts empty.
+        Dim ordner = IO.Path.Combine(IO.Path.GetTempPath(), "welnovio-einstellungen")
+        If IO.Directory.Exists(ordner) Then IO.Directory.Delete(ordner, True)
+        Dim vorher = Environment.GetEnvironmentVariable("XDG_DATA_HOME")
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", ordner)
+        Try
+            Starte(AddressOf ErsterStart)
+            Assert.Equal({"Neue Firma", "Vorname Nachname", "False"}, CType(Starte(AddressOf ZweiterStart), String()))
+        Finally
+            Environment.SetEnvironmentVariable("XDG_DATA_HOME", vorher)
+        End Try
+    End Sub
+
+    Private Shared Function Starte(ByVal start As CrossAppDomainDelegate) As Object
+        Dim bereich = AppDomain.CreateDomain("Start", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        bereich.DoCallBack(start)
+        Dim werte = bereich.GetData("Werte")
+        AppDomain.Unload(bereich)
+        Return werte
+    End Function
+
+    Private Shared Sub ErsterStart()
+        Dim einst As New WelnoVio.My.MySettings
+        einst.Firma = "Neue Firma"
+        einst.Save()
+    End Sub
+
+    Private Shared Sub ZweiterStart()
+        Dim einst As New WelnoVio.My.MySettings
+        AppDomain.CurrentDomain.SetData("Werte", New String() {einst.Firma, einst.Name, (einst.FontFarbe = Color.Empty).ToString()})
+    End Sub
+
 End Class
