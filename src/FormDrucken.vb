@@ -71,6 +71,8 @@ Public Class FormDrucken
         PrintDocument1.PrinterSettings.Copies = NumericUpDownSeitenanzahl.Value
         If PrintDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
+            ' Mono's preview leaves its own print controller on the document; print through the printer's.
+            PrintDocument1.PrintController = New Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub
@@ -189,6 +191,8 @@ Public Class FormDrucken
         PrintDocument1.PrinterSettings.Copies = 1
         nochZuDrucken = 1
         StartPos = 1
+        ' Mono's preview leaves its own print controller on the document; print through the printer's.
+        PrintDocument1.PrintController = New Printing.StandardPrintController
         PrintDocument1.Print()
   
     End Sub

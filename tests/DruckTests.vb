@@ -99,9 +99,10 @@ Public Class DruckTests
     End Sub
 
     <Fact>
-    Public Sub VorschauImDialogUndImHauptfensterZeigtDieSeite()
+    Public Sub VorschauDruckUndVorschauInEinerSitzung()
         Ui.Run(Sub()
                    Dim form = Starte()
+                   Dim vorher = Pdfs()
                    Dim bilder As New List(Of Bitmap)
                    ' Mono's preview draws the page at the screen's resolution into a picture of 100 pixels per inch.
                    Dim dpi As Single
@@ -116,11 +117,16 @@ Public Class DruckTests
                    ImDialog(form, Sub(d)
                                       Ui.Antworte(Function(p) TypeOf p Is PrintPreviewDialog, merke)
                                       d.ButtonVorschau.PerformClick()
+                                      d.ButtonTestkarte.PerformClick()
+                                      Ui.Antworte(Function(p) TypeOf p Is PrintPreviewDialog, merke)
+                                      d.ButtonVorschau.PerformClick()
                                       d.Close()
                                   End Sub)
+                   Dim testkarte = NeuesPdf(vorher)
                    Ui.Antworte(Function(p) TypeOf p Is PrintPreviewDialog, merke)
                    form.ButtonVorschau.PerformClick()
-                   Assert.Equal(2, bilder.Count)
+                   Assert.Equal("X.........", Belegung(testkarte(0)))
+                   Assert.Equal(3, bilder.Count)
                    For Each bild In bilder
                        Assert.Equal("XXXXXXXXXX", Belegung(bild, dpi))
                        Assert.Equal("XXXXXXXXXX", Schnittmarken(bild, dpi))
