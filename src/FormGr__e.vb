@@ -19,9 +19,6 @@ Public Class FormGröße
         My.Settings.Höhe = NumericUpDownHöhe.Value
         My.Settings.Textrand = NumericUpDownRand.Value
         My.Settings.Bildgröße = NumericUpDownBildgröße.Value
-
-        prg.createBitmaps()
-        prg.createVisitenkarte()
     End Sub
 
     ''' <summary>

@@ -559,6 +559,9 @@ Partial Public Class FormMain
 
     Private Sub ToolStripButtonKartengröße_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonKartengröße.Click
         FormGröße.ShowDialog()
+        ' Templates and reset store the size at once, so the card follows it however the dialog closed.
+        prg.createBitmaps()
+        prg.createVisitenkarte()
     End Sub
 
 

@@ -326,6 +326,20 @@ Public Class HauptfensterTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub KartengrößeVorlageMitAbbruchBautDieKarteNeu()
+        Ui.Run(Sub()
+                   Dim form = Ui.Starte()
+                   Ui.Antworte(Function(f) TypeOf f Is FormGröße, Sub(f)
+                                                                      Dim g = CType(f, FormGröße)
+                                                                      g.ComboBox1.SelectedIndex = 3
+                                                                      g.ButtonAbbruch.PerformClick()
+                                                                  End Sub)
+                   form.ToolStripButtonKartengröße.PerformClick()
+                   Assert.Equal(80.4 / 50.8, prg.BmpText.Width / prg.BmpText.Height, 2)
+               End Sub)
+    End Sub
+
     ''' <summary>Einstellungen, die nicht in der Entwurfsdatei stehen.</summary>
     Private Shared ReadOnly NichtInDerDatei As String() = {"Code", "DialogMeinung", "DruckStart", "Key", "NichtGezahlt", "ProgrammStartAnzahl",
         "Programmstart", "Rechnungsnummer", "UpdatePfad", "UpdateVorhanden", "UpdateZähler", "Verzeichnis"}
