@@ -113,6 +113,8 @@ Public Class DialogTests
                        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Nothing)
                    End Try
                    Assert.Equal("hilfe.chm", IO.File.ReadAllText(protokoll).Trim())
+                   Dim datei = IO.Path.Combine(Application.StartupPath, "hilfe.chm")
+                   Assert.Equal("ITSF", Text.Encoding.ASCII.GetString(IO.File.ReadAllBytes(datei), 0, 4))
                End Sub)
     End Sub
 
