@@ -1,4 +1,4 @@
-Imports WelnoVio
+﻿Imports WelnoVio
 
 ''' <summary>
 ''' Runs every test on one UI thread: the program's default form instances (My.Forms) and its
@@ -11,17 +11,26 @@ Public Module Ui
     Public Sub Run(ByVal aktion As Action)
         If uiThread Is Nothing Then
             Dim bereit As New Threading.ManualResetEvent(False)
+            Dim startFehler As Exception = Nothing
             uiThread = New Threading.Thread(Sub()
-                                                träger = New Control
-                                                träger.CreateControl()
-                                                Dim h = träger.Handle
+                                                Try
+                                                    träger = New Control
+                                                    träger.CreateControl()
+                                                    Dim h = träger.Handle
+                                                Catch ex As Exception
+                                                    startFehler = ex
+                                                End Try
                                                 bereit.Set()
-                                                Application.Run()
+                                                If startFehler Is Nothing Then Application.Run()
                                             End Sub)
             uiThread.IsBackground = True
             uiThread.SetApartmentState(Threading.ApartmentState.STA)
             uiThread.Start()
             bereit.WaitOne()
+            If startFehler IsNot Nothing Then
+                uiThread = Nothing
+                Throw New Exception("Kein UI-Thread: " & startFehler.Message, startFehler)
+            End If
         End If
         Dim fehler As Exception = Nothing
         träger.Invoke(New MethodInvoker(Sub()
