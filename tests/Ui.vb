@@ -1,4 +1,4 @@
-﻿Imports WelnoVio
+Imports WelnoVio
 
 ''' <summary>
 ''' Runs every test on one UI thread: the program's default form instances (My.Forms) and its
