@@ -63,7 +63,9 @@ Public Class DownloadTests
 
     ''' <summary>version.xml as GetUpdate reads it, for Programmversion 5.03.</summary>
     Private Shared Function Versionen(ByVal aktuell As String, ByVal upgrade As String) As Byte()
-        Return Text.Encoding.UTF8.GetBytes("<Versionen><SYDENOR-Fixvis5>" & aktuell & "</SYDENOR-Fixvis5><Link>http://updates.example/voll</Link>" &
+        Dim einstellungen = WelnoVio.My.MySettings.Default
+        Dim element As String = einstellungen.Programmname & Split(einstellungen.Programmversion, ".")(0)
+        Return Text.Encoding.UTF8.GetBytes("<Versionen><" & element & ">" & aktuell & "</" & element & "><Link>http://updates.example/voll</Link>" &
             "<News>Neu in " & aktuell & "</News><Upgrade>" & upgrade & "</Upgrade><UpgradeLink>http://updates.example/upgrade</UpgradeLink>" &
             "<UpgradeNews>Neu in " & upgrade & "</UpgradeNews><Preis>19</Preis></Versionen>")
     End Function
@@ -246,10 +248,12 @@ Public Class DownloadTests
     <Fact>
     Public Sub LernvideoWirdGeladenUndGestartet()
         Ui.Run(Sub()
-                   Const quelle As String = "www.vendor-downloads.example/download/Cast/SYDENOR-Fixvis.wmv"
-                   Dim ordner As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "SYDENOR")
-                   Dim video As String = IO.Path.Combine(ordner, "SYDENOR-Fixvis5", "SYDENOR-Fixvis.wmv")
-                   Dim ordnerDa As Boolean = IO.Directory.Exists(ordner)
+                   Dim name As String = WelnoVio.My.MySettings.Default.Programmname & ".wmv"
+                   Dim quelle As String = "www.vendor-downloads.example/download/Cast/" & name
+                   ' The program lays the video two folders deep in CommonApplicationData: found there by its name.
+                   Dim daten As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
+                   Dim vorher As String() = IO.Directory.GetDirectories(daten)
+                   Dim video As String = Nothing
                    Dim form = Ui.Starte()
                    anbieter.Lege(quelle, Text.Encoding.ASCII.GetBytes("Video"))
                    Try
@@ -260,18 +264,25 @@ Public Class DownloadTests
                                            ' Mono cannot start a .wmv here, so the start fails as the download does and
                                            ' the video is removed: the message shows whether it had come.
                                            Ui.Antworte(Function(m) m.Text = "Fehler beim Download", Sub(m)
-                                                                                                        If IO.File.Exists(video) Then geladen = IO.File.ReadAllText(video)
+                                                                                                        For Each d As String In IO.Directory.GetDirectories(daten)
+                                                                                                            For Each unter As String In IO.Directory.GetDirectories(d)
+                                                                                                                Dim pfad As String = IO.Path.Combine(unter, name)
+                                                                                                                If IO.File.Exists(pfad) Then video = pfad : geladen = IO.File.ReadAllText(pfad)
+                                                                                                            Next
+                                                                                                        Next
                                                                                                         Ui.Klicke(m, "OK")
                                                                                                     End Sub)
                                            Ui.Klicke(f, "Yes")
                                        End Sub)
                            form.LernvideoAnsehenToolStripMenuItem.PerformClick()
                            Assert.Equal(daGewesen, geladen)
-                           Assert.False(IO.File.Exists(video))
+                           Assert.False(video IsNot Nothing AndAlso IO.File.Exists(video))
                            anbieter.Entferne(quelle)
                        Next
                    Finally
-                       If Not ordnerDa AndAlso IO.Directory.Exists(ordner) Then IO.Directory.Delete(ordner, True)
+                       For Each neu As String In IO.Directory.GetDirectories(daten)
+                           If Array.IndexOf(vorher, neu) < 0 Then IO.Directory.Delete(neu, True)
+                       Next
                    End Try
                End Sub)
     End Sub

@@ -385,10 +385,13 @@ Public Class HauptfensterTests
                    prg.bildMuster = Farbbild(24, 24, Color.Lime)
                    prg.bildHintergrund = Farbbild(40, 10, Color.Blue)
                    Dim gespeichert = Entwurf()
-                   Dim datei = IO.Path.Combine(Ordner(), "rund.Fixvis")
-                   IO.File.Delete(datei)
-                   Ui.WähleDatei("Save", datei)
+                   For Each alt In IO.Directory.GetFiles(Ordner(), "rund*")
+                       IO.File.Delete(alt)
+                   Next
+                   Ui.WähleDatei("Save", IO.Path.Combine(Ordner(), "rund"))
                    form.SpeichernToolStripMenuItem.PerformClick()
+                   'der Speicherdialog hängt die Endung seines Filters an: geladen wird die geschriebene Datei
+                   Dim datei = IO.Directory.GetFiles(Ordner(), "rund*").Single()
                    Assert.Equal(Ordner(), Einst.Verzeichnis)
 
                    Einst.Reset()
@@ -436,7 +439,7 @@ Public Class HauptfensterTests
                    Dim form = Ui.Starte()
                    Dim bildpfad = IO.Path.Combine(Ordner(), "altbild.png")
                    Farbbild(16, 12, Color.Red).Save(bildpfad, Imaging.ImageFormat.Png)
-                   Dim datei = IO.Path.Combine(Ordner(), "alt.Fixvis")
+                   Dim datei = IO.Path.Combine(Ordner(), "alt.entwurf")
                    AlterEntwurf(datei, bildpfad, 99, "2.1")
                    Einst.HintergrundArt = 2 : Einst.FontFarbverlauf = True : Einst.FontKleinFarbverlauf = True : Einst.FontSchatten = True
                    Einst.FontKleinSchatten = True : Einst.Autoausrichtung = False : Einst.BildTransparent = True : Einst.BildAutogröße = False
@@ -460,7 +463,7 @@ Public Class HauptfensterTests
     Public Sub AbgeschnittenerEntwurfMeldetSichUndBehältDasGelesene()
         Ui.Run(Sub()
                    Dim form = Ui.Starte()
-                   Dim datei = IO.Path.Combine(Ordner(), "kurz.Fixvis")
+                   Dim datei = IO.Path.Combine(Ordner(), "kurz.entwurf")
                    AlterEntwurf(datei, "", 1, "5.03")
                    Using w As New IO.BinaryWriter(IO.File.Open(datei, IO.FileMode.Append))
                        w.Write("Hinter")
@@ -499,7 +502,7 @@ Public Class HauptfensterTests
                    Finally
                        IO.File.Delete(historie)
                    End Try
-                   Assert.Equal({"SYDENOR-Fixvis", "5.03", "Sharewareversion - das Programm ist nicht freigeschalten", "5.03 neue Muster"}, texte)
+                   Assert.Equal({WelnoVio.My.MySettings.Default.Programmname, "5.03", "Sharewareversion - das Programm ist nicht freigeschalten", "5.03 neue Muster"}, texte)
                End Sub)
     End Sub
 
