@@ -33,8 +33,9 @@ Partial Public Class FormMain
             ' The folder is remembered as soon as the dialog is confirmed, before writing, so it
             ' changes even when the write fails.
             My.Settings.Verzeichnis = System.IO.Path.GetDirectoryName(sf.FileName)
+            Dim fs As FileStream = Nothing
             Try
-                Dim fs As New FileStream(sf.FileName, FileMode.OpenOrCreate, FileAccess.Write)
+                fs = New FileStream(sf.FileName, FileMode.Create, FileAccess.Write)
                 Dim sw As New BinaryWriter(fs)
 
                 ' The order and type of every write here is the file format. A loader must read
@@ -256,6 +257,8 @@ Partial Public Class FormMain
                 ' Any failure while writing is reported only as a message. Fields written before
                 ' the error stay in the file.
                 MessageBox.Show(ex.Message)
+            Finally
+                If fs IsNot Nothing Then fs.Close()
             End Try
         End If
     End Sub

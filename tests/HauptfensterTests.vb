@@ -393,6 +393,13 @@ Public Class HauptfensterTests
                    'der Speicherdialog hängt die Endung seines Filters an: geladen wird die geschriebene Datei
                    Dim datei = IO.Directory.GetFiles(Ordner(), "rund*").Single()
                    Assert.Equal(Ordner(), Einst.Verzeichnis)
+                   'über eine längere Datei gespeichert, bleibt von ihr kein Rest am Ende stehen
+                   Dim länge = FileLen(datei)
+                   IO.File.AppendAllText(datei, New String("x"c, 5000))
+                   Ui.WähleDatei("Save", datei)
+                   Ui.Antworte(Function(f) f.GetType().Name = "MessageBoxForm", Sub(f) Ui.Klicke(f, "OK"))
+                   form.SpeichernToolStripMenuItem.PerformClick()
+                   Assert.Equal(länge, FileLen(datei))
 
                    Einst.Reset()
                    Einst.MusterBild = 0
