@@ -133,7 +133,7 @@ Public Class FormDrucken
                     ' On a real printer the graphics origin sits at the hard margin, but in the
                     ' preview it sits at the paper corner. So the shift back is applied only when
                     ' printing.
-                    If Not prg.vorschau Then e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 2.56, -e.PageSettings.HardMarginY / 2.56)
+                    If Not prg.vorschau Then e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX * 0.254, -e.PageSettings.HardMarginY * 0.254)
                     e.Graphics.TranslateTransform(My.Settings.DruckAusgleichX, My.Settings.DruckAusgleichY)
                     e.Graphics.TranslateTransform(My.Settings.SeiteRandLinks, My.Settings.SeiteRandOben)
                     e.Graphics.TranslateTransform((j - 1) * (My.Settings.Breite + My.Settings.SeiteAbstandRechts), (i - 1) * (My.Settings.Höhe + My.Settings.SeiteAbstandUnten))
@@ -154,6 +154,7 @@ Public Class FormDrucken
 
                         e.Graphics.DrawLine(red, My.Settings.Breite - 2, My.Settings.Höhe, My.Settings.Breite + 2, My.Settings.Höhe)
                         e.Graphics.DrawLine(red, My.Settings.Breite, My.Settings.Höhe - 2, My.Settings.Breite, My.Settings.Höhe + 2)
+                        red.Dispose()
                     End If
                     nochZuDrucken -= 1
                     If nochZuDrucken = 0 Then Exit For
@@ -172,7 +173,8 @@ Public Class FormDrucken
             Next
         End If
         prg.drucken = False
-        prg.vorschau = False
+        ' A preview keeps its flag until its last page, so no later page gets the hard-margin shift.
+        If Not (nochZuDrucken > 0 And nochZuDrucken < 100) Then prg.vorschau = False
         ' In card mode, pages continue until the count reaches zero. Later pages start again at
         ' the first position.
         If nochZuDrucken > 0 And nochZuDrucken < 100 Then

@@ -80,6 +80,7 @@ Partial Public Class FormMain
 
         e.Graphics.DrawRectangle(Pens.Orange, (PanelUnten.Width \ 2) - 38, 5, 75, 75)
         e.Graphics.DrawRectangle(Pens.Yellow, (PanelUnten.Width \ 2) - 39, 4, 77, 77)
+        lineBrush.Dispose()
     End Sub
 
     Private Sub PanelMusterSchnitt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelMusterSchnitt.MouseDown
@@ -144,6 +145,7 @@ Partial Public Class FormMain
 
         e.Graphics.DrawRectangle(Pens.Orange, (PanelUnten.Width \ 2) - 38, 5, 75, 75)
         e.Graphics.DrawRectangle(Pens.Yellow, (PanelUnten.Width \ 2) - 39, 4, 77, 77)
+        lineBrush.Dispose()
     End Sub
 
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
@@ -169,12 +171,14 @@ Partial Public Class FormMain
         If My.Settings.DialogMeinung = False Then
             Dim frm As New FrmMeinung
             frm.ShowDialog()
+            frm.Dispose()
         End If
 
         ' FormWerbung is shown on every close. FrmMeinung is shown only while DialogMeinung is
         ' False.
         Dim fm As New FormWerbung
         fm.ShowDialog()
+        fm.Dispose()
     End Sub
 
     Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -226,6 +230,7 @@ Partial Public Class FormMain
         ' this to get card millimetres.
         prg.mmX = gra.DpiX / 25.4!
         prg.mmY = gra.DpiY / 25.4!
+        gra.Dispose()
 
         TrackBarHelligkeit.Value = My.Settings.MusterHelligkeit * 10
         TrackBarTransparenz.Value = My.Settings.MusterTransparenz

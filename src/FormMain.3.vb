@@ -105,9 +105,9 @@ Partial Public Class FormMain
       ' During a drag the overlay follows the pixel delta. The image (case 3) also needs its
       ' stored position, which is scaled by Zoom. Text overlays get no such term.
       If prg.verschieben <> 3 And prg.verschieben > 0 Then
-        e.Graphics.DrawImage(prg.bmpverschieben, prg.diffX / prg.mmX + x_diff / prg.mmX, prg.diffY / prg.mmY + y_diff / prg.mmX)
+        e.Graphics.DrawImage(prg.bmpverschieben, prg.diffX / prg.mmX + x_diff / prg.mmX, prg.diffY / prg.mmY + y_diff / prg.mmY)
       ElseIf prg.verschieben = 3 Then
-        e.Graphics.DrawImage(prg.bmpverschieben, prg.diffX / prg.mmX + x_diff / prg.mmX + My.Settings.BildPositionX * prg.Zoom, prg.diffY / prg.mmY + y_diff / prg.mmX + My.Settings.BildPositionY * prg.Zoom)
+        e.Graphics.DrawImage(prg.bmpverschieben, prg.diffX / prg.mmX + x_diff / prg.mmX + My.Settings.BildPositionX * prg.Zoom, prg.diffY / prg.mmY + y_diff / prg.mmY + My.Settings.BildPositionY * prg.Zoom)
       End If
 
     End If
@@ -385,6 +385,7 @@ Partial Public Class FormMain
     If prg.GetUpdate = True Then
       Dim Form As New FormUpdate
       Form.ShowDialog()
+      Form.Dispose()
     Else
       Try
         System.Diagnostics.Process.Start("http://www.vendor.example/steuerung.aspx?seite=update&programm=" & My.Application.Info.ProductName & "&version=" & My.Settings.Programmversion)

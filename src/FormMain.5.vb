@@ -14,6 +14,7 @@ Partial Public Class FormMain
         If IO.Directory.Exists(My.Settings.Verzeichnis) Then dialog.InitialDirectory = My.Settings.Verzeichnis
 
         If dialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Dim Stream As IO.FileStream = Nothing
             Try
                 ' Images and free texts are cleared first, so a file without those sections does
                 ' not keep the values of the previously loaded design.
@@ -24,7 +25,7 @@ Partial Public Class FormMain
                 My.Settings.FreierText2 = ""
                 My.Settings.FreierText3 = ""
 
-                Dim Stream As New IO.FileStream(dialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+                Stream = New IO.FileStream(dialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim reader As New IO.BinaryReader(Stream)
 
                 Dim intFarbeLoad As Int32
@@ -366,6 +367,8 @@ Partial Public Class FormMain
                 TrackBarTransparenz.Value = My.Settings.MusterTransparenz
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                If Stream IsNot Nothing Then Stream.Close()
             End Try
             ' Redrawing runs even after a load error, so the partly loaded settings are what is
             ' shown. The bound text fields read them again first, since Mono does not pass a

@@ -257,6 +257,7 @@ Partial Public Class FormMain
         ' A new update dialog instance is created on every click.
         Dim u As New FormUpdate
         u.ShowDialog()
+        u.Dispose()
     End Sub
 
 #End Region

@@ -80,6 +80,7 @@ Public Class ClassPrg
             Dim gr As Graphics = Drawing.Graphics.FromImage(prg.BmpText)
             gr.Clear(Color.White)
             paintVisitenkarte(gr)
+            gr.Dispose()
         End If
         FormMain.PictureBox1.Invalidate()
     End Sub
@@ -1093,6 +1094,8 @@ Public Class ClassPrg
                 gr.FillPath(pinsel_aussen, pfad)
         End Select
         gr.ResetClip()
+        pinsel_textur.Dispose()
+        If bSkaliert IsNot Muster Then bSkaliert.Dispose()
     End Sub
 
     Public Sub paintVisitenkarte(ByVal gr As Graphics)
@@ -1171,9 +1174,15 @@ Public Class ClassPrg
             Catch ex As Exception
             End Try
         ElseIf My.Settings.Musterart > 0 Then
-            paintMuster(gr, recField, My.Settings.MusterSchnitt, New Bitmap(prg.PfadMuster & "SF_Muster0001.jpg"), False)
+            Using bmpMuster As New Bitmap(prg.PfadMuster & "SF_Muster0001.jpg")
+                paintMuster(gr, recField, My.Settings.MusterSchnitt, bmpMuster, False)
+            End Using
         Else
-            If My.Settings.MusterBild > 0 Then paintMuster(gr, recField, My.Settings.MusterSchnitt, New Bitmap(prg.PfadMuster & "SF_Muster" & My.Settings.MusterBild.ToString("0000") & ".jpg"), False)
+            If My.Settings.MusterBild > 0 Then
+                Using bmpMuster As New Bitmap(prg.PfadMuster & "SF_Muster" & My.Settings.MusterBild.ToString("0000") & ".jpg")
+                    paintMuster(gr, recField, My.Settings.MusterSchnitt, bmpMuster, False)
+                End Using
+            End If
         End If
 
         If prg.drucken = True And (My.Settings.ÜberdruckX > 0 Or My.Settings.ÜberdruckY > 0) Then
@@ -1427,7 +1436,7 @@ Public Class ClassPrg
             grafi.DrawString(Text1, My.Settings.FontFrei1, pinselFrei1, New RectangleF(My.Settings.FontFrei1PositionX, My.Settings.FontFrei1PositionY, recField2.Width, recField2.Height), StringFormat_freiertext)
             prg.recTextFrei1 = New RectangleF(My.Settings.FontFrei1PositionX, My.Settings.FontFrei1PositionY, gr.MeasureString(Text1, My.Settings.FontFrei1, recField2.Width, StringFormat_freiertext).Width, gr.MeasureString(Text1, My.Settings.FontFrei1, recField2.Width, StringFormat_freiertext).Height)
         Else
-            prg.recTextFrei1 = New RectangleF(My.Settings.FontFrei3PositionX, My.Settings.FontFrei3PositionY, 0, 0)
+            prg.recTextFrei1 = New RectangleF(My.Settings.FontFrei1PositionX, My.Settings.FontFrei1PositionY, 0, 0)
         End If
         If Text2 <> "" Then
             myMode2 = My.Settings.FontFrei2FarbverlaufRichtung
@@ -1464,7 +1473,7 @@ Public Class ClassPrg
             grafi.DrawString(Text2, My.Settings.FontFrei2, pinselFrei2, New RectangleF(My.Settings.FontFrei2PositionX, My.Settings.FontFrei2PositionY, recField2.Width, recField2.Height), StringFormat_freiertext)
             prg.recTextFrei2 = New RectangleF(My.Settings.FontFrei2PositionX, My.Settings.FontFrei2PositionY, gr.MeasureString(Text2, My.Settings.FontFrei2, recField2.Width, StringFormat_freiertext).Width, gr.MeasureString(Text2, My.Settings.FontFrei2, recField2.Width, StringFormat_freiertext).Height)
         Else
-            prg.recTextFrei2 = New RectangleF(My.Settings.FontFrei3PositionX, My.Settings.FontFrei3PositionY, 0, 0)
+            prg.recTextFrei2 = New RectangleF(My.Settings.FontFrei2PositionX, My.Settings.FontFrei2PositionY, 0, 0)
         End If
         If Text3 <> "" Then
             myMode2 = My.Settings.FontFrei3FarbverlaufRichtung
@@ -1519,6 +1528,7 @@ Public Class ClassPrg
         End If
 
         gr.ResetClip()
+        gr2.Dispose()
     End Sub
 
     Public Sub refresh()
@@ -1559,7 +1569,7 @@ Public Class ClassPrg
 
     Public Shared Sub MailSendenEasy(ByVal nach As String, ByVal Betreff As String, ByVal Text As String)
         Try
-            System.Diagnostics.Process.Start("mailto:" & nach & "?subject=" + Betreff + "&body=" + Text)
+            System.Diagnostics.Process.Start("mailto:" & nach & "?subject=" + Uri.EscapeDataString(Betreff) + "&body=" + Uri.EscapeDataString(Text))
         Catch ex As Exception
         End Try
     End Sub
