@@ -1614,7 +1614,7 @@ Public Class ClassPrg
         Dim leseEinstellungen As New Xml.XmlReaderSettings
         leseEinstellungen.DtdProcessing = Xml.DtdProcessing.Prohibit
         Try
-            Using leser As Xml.XmlReader = Xml.XmlReader.Create("http://updates.example/download/version.xml", leseEinstellungen)
+            Using leser As Xml.XmlReader = Xml.XmlReader.Create("https://updates.example/download/version.xml", leseEinstellungen)
                 dokument.Load(leser)
             End Using
             r = New Xml.XmlNodeReader(dokument)

@@ -2,13 +2,17 @@ Imports WelnoVio
 
 ''' <summary>
 ''' Starts the stand-in for the vendor's servers (stubs/VendorServer) on a free port with an empty
-''' folder and points http_proxy at it; the tests lay their files into that folder.
+''' folder and points http_proxy at it; the tests lay their files into that folder. For https it
+''' shows a certificate made here, the one the tests trust.
 ''' </summary>
 Public Class Anbieter
     Implements IDisposable
 
     Public ReadOnly Ordner As String = IO.Path.Combine(IO.Path.GetTempPath(), "WelnoVioServer" & Process.GetCurrentProcess().Id)
     Private ReadOnly server As Process
+    Private ReadOnly zertifikat As Security.Cryptography.X509Certificates.X509Certificate2
+    ''' <summary>How often a TLS connection showed the stand-in's certificate.</summary>
+    Public Geprüft As Integer
 
     Public Sub New()
         IO.Directory.CreateDirectory(Ordner)
@@ -16,7 +20,14 @@ Public Class Anbieter
         frei.Start()
         Dim port As Integer = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
         frei.Stop()
-        server = Process.Start("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VendorServer.exe") & """ """ & Ordner & """ " & port)
+        Process.Start("sh", "-c 'openssl req -x509 -newkey rsa:2048 -nodes -keyout - -days 2 -subj /CN=updates.example 2>/dev/null | openssl pkcs12 -export -out """ &
+                      Ordner & ".pfx"" -passout pass: -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1'").WaitForExit()
+        zertifikat = New Security.Cryptography.X509Certificates.X509Certificate2(Ordner & ".pfx", "")
+        Net.ServicePointManager.ServerCertificateValidationCallback = Function(absender, gezeigt, kette, fehler)
+                                                                          Threading.Interlocked.Increment(Geprüft)
+                                                                          Return gezeigt.GetCertHashString() = zertifikat.GetCertHashString()
+                                                                      End Function
+        server = Process.Start("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VendorServer.exe") & """ """ & Ordner & """ " & port & " """ & Ordner & ".pfx""")
         For versuch As Integer = 1 To 100
             Try
                 Using probe As New Net.Sockets.TcpClient("127.0.0.1", port)
@@ -46,6 +57,8 @@ Public Class Anbieter
         server.Kill()
         server.WaitForExit()
         Environment.SetEnvironmentVariable("http_proxy", Nothing)
+        Net.ServicePointManager.ServerCertificateValidationCallback = Nothing
+        IO.File.Delete(Ordner & ".pfx")
         Net.WebRequest.DefaultWebProxy = Net.WebRequest.GetSystemWebProxy()
         IO.Directory.Delete(Ordner, True)
     End Sub
@@ -103,12 +116,15 @@ Public Class DownloadTests
                    Dim uhr As Timer = Schließe(Of FormUpdate)(gesehen)
                    Try
                        anbieter.Lege(Versionsdatei, Versionen("5.03", "6.1"))
+                       Dim geprüft As Integer = anbieter.Geprüft
                        Dim form As FormMain = Nothing
                        For start As Integer = 1 To 4
                            form = Ui.Starte(start = 1)
                            Assert.True(form.ButtonUpdate.Visible)
                        Next
                        Assert.Equal(3, gesehen.Count)
+                       'die Versionsdatei kommt über TLS
+                       Assert.True(anbieter.Geprüft > geprüft)
                        Assert.Contains("Es gibt eine neue Version: 6.1", gesehen(0))
                        Assert.Contains("Neu in 6.1", gesehen(0))
 
