@@ -10,7 +10,6 @@ Public Class Anbieter
 
     Public ReadOnly Ordner As String = IO.Path.Combine(IO.Path.GetTempPath(), "WelnoVioServer" & Process.GetCurrentProcess().Id)
     Private ReadOnly server As Process
-    Private ReadOnly zertifikat As Security.Cryptography.X509Certificates.X509Certificate2
     ''' <summary>How often a TLS connection showed the stand-in's certificate.</summary>
     Public Geprüft As Integer
 
@@ -22,7 +21,7 @@ Public Class Anbieter
         frei.Stop()
         Process.Start("sh", "-c 'openssl req -x509 -newkey rsa:2048 -nodes -keyout - -days 2 -subj /CN=updates.example 2>/dev/null | openssl pkcs12 -export -out """ &
                       Ordner & ".pfx"" -passout pass: -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1'").WaitForExit()
-        zertifikat = New Security.Cryptography.X509Certificates.X509Certificate2(Ordner & ".pfx", "")
+        Dim zertifikat As New Security.Cryptography.X509Certificates.X509Certificate2(Ordner & ".pfx", "")
         Net.ServicePointManager.ServerCertificateValidationCallback = Function(absender, gezeigt, kette, fehler)
                                                                           Threading.Interlocked.Increment(Geprüft)
                                                                           Return gezeigt.GetCertHashString() = zertifikat.GetCertHashString()
