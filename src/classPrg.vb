@@ -1,64 +1,64 @@
 Public Class ClassPrg
 
-    Private i1, i2 As Decimal
+    Private m_mmX, m_mmY As Decimal
 
     Public Property mmX() As Decimal
         Get
-            Return i1
+            Return m_mmX
         End Get
         Set(ByVal value As Decimal)
-            i1 = value
+            m_mmX = value
         End Set
     End Property
 
     Public Property mmY() As Decimal
         Get
-            Return i2
+            Return m_mmY
         End Get
         Set(ByVal value As Decimal)
-            i2 = value
+            m_mmY = value
         End Set
     End Property
 
     Public BmpText, BmpBack, MusterKlein As Bitmap, Muster(), Schnitt() As Bitmap, pfade(0) As Drawing2D.GraphicsPath, Zoom As Single
     Public recText1, recText2, recBild, recTextFrei1, recTextFrei2, recTextFrei3 As RectangleF, diffX, diffY As Single
 
-    Private s1 As String
+    Private m_PfadMuster As String
 
     Public Property PfadMuster() As String
         Get
-            Return s1
+            Return m_PfadMuster
         End Get
         Set(ByVal value As String)
-            s1 = value
+            m_PfadMuster = value
         End Set
     End Property
 
-    Private bool1, bool2, bool3 As Boolean
+    Private m_drucken, m_vorschau, m_vollversion As Boolean
     Public Property drucken() As Boolean
         Get
-            Return bool1
+            Return m_drucken
         End Get
         Set(ByVal value As Boolean)
-            bool1 = value
+            m_drucken = value
         End Set
     End Property
 
     Public Property vorschau() As Boolean
         Get
-            Return bool2
+            Return m_vorschau
         End Get
         Set(ByVal value As Boolean)
-            bool2 = value
+            m_vorschau = value
         End Set
     End Property
 
     Public Property vollversion() As Boolean
         Get
-            Return bool3
+            Return m_vollversion
         End Get
         Set(ByVal value As Boolean)
-            bool3 = value
+            m_vollversion = value
         End Set
     End Property
 
@@ -151,10 +151,8 @@ Public Class ClassPrg
         Dim pfad As Drawing2D.GraphicsPath
         Dim myMatrix As New Drawing2D.Matrix
         Dim myMatrix2 As New Drawing2D.Matrix
-        Dim Verhältnis As Single = Muster.Width / Muster.Height, a As Single = rec.Width / Verhältnis
 
-        Dim pinsel_aussen As Object, faktor As Single = rec.Width / Muster.Width
-        If faktor < rec.Height / Muster.Height Then faktor = rec.Width / rec.Height
+        Dim pinsel_aussen As Object
 
         Dim bSkaliert As Bitmap = bildZentriertAnpassen(Muster, rec)
         Dim pinsel_textur As Object = New TextureBrush(bSkaliert, New Rectangle(0, 0, bSkaliert.Width, bSkaliert.Height), ia)
@@ -164,8 +162,7 @@ Public Class ClassPrg
         pinsel_aussen = pinsel_textur
 
         Dim pinsel_innen As New SolidBrush(My.Settings.MusterFarbe)
-        Dim myMode As Drawing2D.LinearGradientMode = Nothing
-        myMode = My.Settings.MusterFarbüberlaufRichtung
+        Dim myMode As Drawing2D.LinearGradientMode = My.Settings.MusterFarbüberlaufRichtung
         Dim colgrad As New Drawing2D.LinearGradientBrush(rec, My.Settings.MusterFarbe, My.Settings.MusterFarbüberlauf, myMode)
 
         If init = False Then
@@ -1103,7 +1100,7 @@ Public Class ClassPrg
         gr.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
         gr.PageUnit = GraphicsUnit.Millimeter
         Dim font As Font = My.Settings.Font, fontKlein As Font = My.Settings.FontKlein, pinselText As Brush, pinselKlein As Brush, pinselFrei1 As Brush, pinselFrei2 As Brush, pinselFrei3 As Brush, hightKlein As Single
-        Dim recField, recField2 As RectangleF, format As New StringFormat, Text As String = "", TextKlein As String = "", Text1 As String = "", Text2 As String = "", Text3 As String = ""
+        Dim recField, recField2 As RectangleF, Text As String = "", TextKlein As String = "", Text1 As String = "", Text2 As String = "", Text3 As String = ""
         Dim StringFormat_text As New StringFormat, StringFormat_kleinerText As New StringFormat, StringFormat_freiertext As New StringFormat
 
         With FormMain
@@ -1146,8 +1143,7 @@ Public Class ClassPrg
             Case 1
                 gr.FillRectangle(New SolidBrush(My.Settings.Hintergrundfarbe), recField)
             Case 2
-                Dim myMode As Drawing2D.LinearGradientMode = Nothing
-                myMode = My.Settings.HintergrundFarbüberlaufRichtung
+                Dim myMode As Drawing2D.LinearGradientMode = My.Settings.HintergrundFarbüberlaufRichtung
                 gr.FillRectangle(New Drawing2D.LinearGradientBrush(recField, My.Settings.Hintergrundfarbe, My.Settings.HintergrundFarbüberlauf, myMode), recField)
             Case 3
                 Try
@@ -1278,7 +1274,6 @@ Public Class ClassPrg
         End If
         Dim myMode2 As Drawing2D.LinearGradientMode
 
-        myMode2 = Nothing
         myMode2 = My.Settings.FontFarbverlaufRichtung
 
         If My.Settings.FontFarbverlauf = True Then
@@ -1537,7 +1532,6 @@ Public Class ClassPrg
 
     Public Sub addPath(ByVal pfad As Drawing2D.GraphicsPath)
         ReDim Preserve pfade(pfade.GetUpperBound(0) + 1)
-        pfade(pfade.GetUpperBound(0)) = New Drawing2D.GraphicsPath
         pfade(pfade.GetUpperBound(0)) = pfad.Clone
     End Sub
 
@@ -1577,7 +1571,6 @@ Public Class ClassPrg
     Public Function bildZentriertAnpassen(ByVal image As Bitmap, ByVal rec As RectangleF) As Bitmap
         Dim verhältnis As Single = image.Width / image.Height
         Dim verhältnis2 As Single = rec.Width / rec.Height
-        Dim faktor As Single = rec.Width / verhältnis
         If verhältnis < verhältnis2 Then
             Dim bmp As New Bitmap(image.Width, image.Width / verhältnis2, Imaging.PixelFormat.Format24bppRgb)
             Dim gr As Graphics = Drawing.Graphics.FromImage(bmp)
