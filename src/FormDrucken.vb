@@ -139,22 +139,22 @@ Public Class FormDrucken
                     e.Graphics.TranslateTransform((j - 1) * (My.Settings.Breite + My.Settings.SeiteAbstandRechts), (i - 1) * (My.Settings.Höhe + My.Settings.SeiteAbstandUnten))
                     prg.paintVisitenkarte(e.Graphics)
                     If My.Settings.Schnittmarken Then
-                        Dim red As New Pen(Color.Black)
-                        red.Width = 0.1
+                        Dim stift As New Pen(Color.Black)
+                        stift.Width = 0.1
                         ' The cut marks are 4 mm crosses centred on each card corner. The 0.1 pen
                         ' width is in millimetres because of PageUnit.
-                        e.Graphics.DrawLine(red, -2, 0, 2, 0)
-                        e.Graphics.DrawLine(red, 0, -2, 0, 2)
+                        e.Graphics.DrawLine(stift, -2, 0, 2, 0)
+                        e.Graphics.DrawLine(stift, 0, -2, 0, 2)
 
-                        e.Graphics.DrawLine(red, My.Settings.Breite - 2, 0, My.Settings.Breite + 2, 0)
-                        e.Graphics.DrawLine(red, My.Settings.Breite, -2, My.Settings.Breite, 2)
+                        e.Graphics.DrawLine(stift, My.Settings.Breite - 2, 0, My.Settings.Breite + 2, 0)
+                        e.Graphics.DrawLine(stift, My.Settings.Breite, -2, My.Settings.Breite, 2)
 
-                        e.Graphics.DrawLine(red, 0, My.Settings.Höhe - 2, 0, My.Settings.Höhe + 2)
-                        e.Graphics.DrawLine(red, -2, My.Settings.Höhe, 2, My.Settings.Höhe)
+                        e.Graphics.DrawLine(stift, 0, My.Settings.Höhe - 2, 0, My.Settings.Höhe + 2)
+                        e.Graphics.DrawLine(stift, -2, My.Settings.Höhe, 2, My.Settings.Höhe)
 
-                        e.Graphics.DrawLine(red, My.Settings.Breite - 2, My.Settings.Höhe, My.Settings.Breite + 2, My.Settings.Höhe)
-                        e.Graphics.DrawLine(red, My.Settings.Breite, My.Settings.Höhe - 2, My.Settings.Breite, My.Settings.Höhe + 2)
-                        red.Dispose()
+                        e.Graphics.DrawLine(stift, My.Settings.Breite - 2, My.Settings.Höhe, My.Settings.Breite + 2, My.Settings.Höhe)
+                        e.Graphics.DrawLine(stift, My.Settings.Breite, My.Settings.Höhe - 2, My.Settings.Breite, My.Settings.Höhe + 2)
+                        stift.Dispose()
                     End If
                     nochZuDrucken -= 1
                     If nochZuDrucken = 0 Then Exit For

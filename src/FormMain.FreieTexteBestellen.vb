@@ -39,7 +39,7 @@ Partial Public Class FormMain
             My.Settings.FontFrei3FarbverlaufRichtung = FormSchrift.ComboBoxFarbverlauf.SelectedIndex
             My.Settings.FontFrei3SchattenRichtung = FormSchrift.ComboBoxSchatten.SelectedIndex
             ' NumericUpDown.Value is Decimal and the setting is Single.
-            My.Settings.FontFrei3SchattenStärke = CSng(FormSchrift.NumericUpDownSchatten.Value)
+            My.Settings.FontFrei3SchattenStärke = FormSchrift.NumericUpDownSchatten.Value
 
             ' The card is rebuilt so the preview shows the new font at once.
             prg.createVisitenkarte()
@@ -88,7 +88,7 @@ Partial Public Class FormMain
     End Sub
 #End Region
 
-#Region "abc"
+#Region "Beschriftungen"
 
     Private Sub Label12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label12.Click
 

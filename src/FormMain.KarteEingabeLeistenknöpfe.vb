@@ -27,10 +27,7 @@ Partial Public Class FormMain
           My.Settings.FontKleinPositionY += (e.Y - y_merken) / prg.Zoom / prg.mmY
 
         Case 3 ' Bild
-          Dim myx As Decimal = e.X - x_merken
-          myx = myx / prg.Zoom
-          myx = myx / prg.mmX
-          My.Settings.BildPositionX += myx
+          My.Settings.BildPositionX += (e.X - x_merken) / prg.Zoom / prg.mmX
           My.Settings.BildPositionY += (e.Y - y_merken) / prg.Zoom / prg.mmY
 
         Case 4
@@ -383,9 +380,9 @@ Partial Public Class FormMain
     ' When GetUpdate is True, the in-program update form is shown. Otherwise the update web page
     ' is opened, with the product name and Programmversion added to the query string.
     If prg.GetUpdate = True Then
-      Dim Form As New FormUpdate
-      Form.ShowDialog()
-      Form.Dispose()
+      Dim fmupdate As New FormUpdate
+      fmupdate.ShowDialog()
+      fmupdate.Dispose()
     Else
       Try
         System.Diagnostics.Process.Start("http://www.vendor.example/steuerung.aspx?seite=update&programm=" & My.Application.Info.ProductName & "&version=" & My.Settings.Programmversion)
