@@ -26,7 +26,7 @@ Partial Public Class FormMain
         FormSchrift.ComboBoxSchatten.SelectedIndex = My.Settings.FontSchattenRichtung
         ' NumericUpDown.Value throws ArgumentOutOfRangeException when the stored strength lies
         ' outside the control's Minimum and Maximum.
-        FormSchrift.NumericUpDownSchatten.Value = CType(My.Settings.FontSchattenStärke, Decimal)
+        FormSchrift.NumericUpDownSchatten.Value = My.Settings.FontSchattenStärke
         If FormSchrift.ShowDialog = DialogResult.OK Then
             My.Settings.Font = FormSchrift.fnt
             My.Settings.FontSchatten = FormSchrift.CheckBoxSchatten.Checked
@@ -39,7 +39,7 @@ Partial Public Class FormMain
             My.Settings.FontSchattenRichtung = FormSchrift.ComboBoxSchatten.SelectedIndex
             ' The Decimal from the control is narrowed to Single for storage, and widened back to
             ' Decimal when the dialog is next filled.
-            My.Settings.FontSchattenStärke = CType(FormSchrift.NumericUpDownSchatten.Value, Single)
+            My.Settings.FontSchattenStärke = FormSchrift.NumericUpDownSchatten.Value
             prg.createVisitenkarte()
         End If
     End Sub
@@ -59,7 +59,7 @@ Partial Public Class FormMain
         FormSchrift.PictureBoxSchatten.BackColor = My.Settings.FontKleinSchattenFarbe
         FormSchrift.ComboBoxFarbverlauf.SelectedIndex = My.Settings.FontKleinFarbverlaufRichtung
         FormSchrift.ComboBoxSchatten.SelectedIndex = My.Settings.FontKleinSchattenRichtung
-        FormSchrift.NumericUpDownSchatten.Value = CType(My.Settings.FontKleinSchattenStärke, Decimal)
+        FormSchrift.NumericUpDownSchatten.Value = My.Settings.FontKleinSchattenStärke
         If FormSchrift.ShowDialog = DialogResult.OK Then
             My.Settings.FontKlein = FormSchrift.fnt
             My.Settings.FontKleinSchatten = FormSchrift.CheckBoxSchatten.Checked
@@ -70,7 +70,7 @@ Partial Public Class FormMain
             My.Settings.FontKleinSchattenFarbe = FormSchrift.PictureBoxSchatten.BackColor
             My.Settings.FontKleinFarbverlaufRichtung = FormSchrift.ComboBoxFarbverlauf.SelectedIndex
             My.Settings.FontKleinSchattenRichtung = FormSchrift.ComboBoxSchatten.SelectedIndex
-            My.Settings.FontKleinSchattenStärke = CType(FormSchrift.NumericUpDownSchatten.Value, Single)
+            My.Settings.FontKleinSchattenStärke = FormSchrift.NumericUpDownSchatten.Value
             prg.createVisitenkarte()
         End If
     End Sub
@@ -194,9 +194,9 @@ Partial Public Class FormMain
         ' Brightness is shown at ten times its value, so 1 becomes slider position 10.
         ' Transparency and colour shift map one to one, so 1 becomes 1. TrackBar.Value throws
         ' ArgumentOutOfRangeException if that position lies outside the slider's range.
-        TrackBarHelligkeit.Value = CInt(My.Settings.MusterHelligkeit * 10)
-        TrackBarTransparenz.Value = CInt(My.Settings.MusterTransparenz)
-        TrackBarFarbverschiebung.Value = CInt(My.Settings.MusterFarbverschiebung)
+        TrackBarHelligkeit.Value = My.Settings.MusterHelligkeit * 10
+        TrackBarTransparenz.Value = My.Settings.MusterTransparenz
+        TrackBarFarbverschiebung.Value = My.Settings.MusterFarbverschiebung
         prg.createVisitenkarte()
     End Sub
 
@@ -310,7 +310,7 @@ Partial Public Class FormMain
         FormSchrift.PictureBoxSchatten.BackColor = My.Settings.FontSchattenFarbe
         FormSchrift.ComboBoxFarbverlauf.SelectedIndex = My.Settings.FontFarbverlaufRichtung
         FormSchrift.ComboBoxSchatten.SelectedIndex = My.Settings.FontSchattenRichtung
-        FormSchrift.NumericUpDownSchatten.Value = CType(My.Settings.FontSchattenStärke, Decimal)
+        FormSchrift.NumericUpDownSchatten.Value = My.Settings.FontSchattenStärke
         If FormSchrift.ShowDialog = DialogResult.OK Then
             My.Settings.Font = FormSchrift.fnt
             My.Settings.FontSchatten = FormSchrift.CheckBoxSchatten.Checked
@@ -321,7 +321,7 @@ Partial Public Class FormMain
             My.Settings.FontSchattenFarbe = FormSchrift.PictureBoxSchatten.BackColor
             My.Settings.FontFarbverlaufRichtung = FormSchrift.ComboBoxFarbverlauf.SelectedIndex
             My.Settings.FontSchattenRichtung = FormSchrift.ComboBoxSchatten.SelectedIndex
-            My.Settings.FontSchattenStärke = CType(FormSchrift.NumericUpDownSchatten.Value, Single)
+            My.Settings.FontSchattenStärke = FormSchrift.NumericUpDownSchatten.Value
             prg.createVisitenkarte()
         End If
     End Sub
@@ -340,7 +340,7 @@ Partial Public Class FormMain
         FormSchrift.PictureBoxSchatten.BackColor = My.Settings.FontKleinSchattenFarbe
         FormSchrift.ComboBoxFarbverlauf.SelectedIndex = My.Settings.FontKleinFarbverlaufRichtung
         FormSchrift.ComboBoxSchatten.SelectedIndex = My.Settings.FontKleinSchattenRichtung
-        FormSchrift.NumericUpDownSchatten.Value = CType(My.Settings.FontKleinSchattenStärke, Decimal)
+        FormSchrift.NumericUpDownSchatten.Value = My.Settings.FontKleinSchattenStärke
         If FormSchrift.ShowDialog = DialogResult.OK Then
             My.Settings.FontKlein = FormSchrift.fnt
             My.Settings.FontKleinSchatten = FormSchrift.CheckBoxSchatten.Checked
@@ -351,7 +351,7 @@ Partial Public Class FormMain
             My.Settings.FontKleinSchattenFarbe = FormSchrift.PictureBoxSchatten.BackColor
             My.Settings.FontKleinFarbverlaufRichtung = FormSchrift.ComboBoxFarbverlauf.SelectedIndex
             My.Settings.FontKleinSchattenRichtung = FormSchrift.ComboBoxSchatten.SelectedIndex
-            My.Settings.FontKleinSchattenStärke = CType(FormSchrift.NumericUpDownSchatten.Value, Single)
+            My.Settings.FontKleinSchattenStärke = FormSchrift.NumericUpDownSchatten.Value
             prg.createVisitenkarte()
         End If
     End Sub
@@ -371,7 +371,7 @@ Partial Public Class FormMain
         FormSchrift.PictureBoxSchatten.BackColor = My.Settings.FontFrei1SchattenFarbe
         FormSchrift.ComboBoxFarbverlauf.SelectedIndex = My.Settings.FontFrei1FarbverlaufRichtung
         FormSchrift.ComboBoxSchatten.SelectedIndex = My.Settings.FontFrei1SchattenRichtung
-        FormSchrift.NumericUpDownSchatten.Value = CType(My.Settings.FontFrei1SchattenStärke, Decimal)
+        FormSchrift.NumericUpDownSchatten.Value = My.Settings.FontFrei1SchattenStärke
         If FormSchrift.ShowDialog = DialogResult.OK Then
             My.Settings.FontFrei1 = FormSchrift.fnt
             My.Settings.FontFrei1Schatten = FormSchrift.CheckBoxSchatten.Checked
@@ -382,7 +382,7 @@ Partial Public Class FormMain
             My.Settings.FontFrei1SchattenFarbe = FormSchrift.PictureBoxSchatten.BackColor
             My.Settings.FontFrei1FarbverlaufRichtung = FormSchrift.ComboBoxFarbverlauf.SelectedIndex
             My.Settings.FontFrei1SchattenRichtung = FormSchrift.ComboBoxSchatten.SelectedIndex
-            My.Settings.FontFrei1SchattenStärke = CType(FormSchrift.NumericUpDownSchatten.Value, Single)
+            My.Settings.FontFrei1SchattenStärke = FormSchrift.NumericUpDownSchatten.Value
             prg.createVisitenkarte()
         End If
     End Sub
@@ -402,7 +402,7 @@ Partial Public Class FormMain
         FormSchrift.PictureBoxSchatten.BackColor = My.Settings.FontFrei2SchattenFarbe
         FormSchrift.ComboBoxFarbverlauf.SelectedIndex = My.Settings.FontFrei2FarbverlaufRichtung
         FormSchrift.ComboBoxSchatten.SelectedIndex = My.Settings.FontFrei2SchattenRichtung
-        FormSchrift.NumericUpDownSchatten.Value = CType(My.Settings.FontFrei2SchattenStärke, Decimal)
+        FormSchrift.NumericUpDownSchatten.Value = My.Settings.FontFrei2SchattenStärke
         If FormSchrift.ShowDialog = DialogResult.OK Then
             My.Settings.FontFrei2 = FormSchrift.fnt
             My.Settings.FontFrei2Schatten = FormSchrift.CheckBoxSchatten.Checked
@@ -413,7 +413,7 @@ Partial Public Class FormMain
             My.Settings.FontFrei2SchattenFarbe = FormSchrift.PictureBoxSchatten.BackColor
             My.Settings.FontFrei2FarbverlaufRichtung = FormSchrift.ComboBoxFarbverlauf.SelectedIndex
             My.Settings.FontFrei2SchattenRichtung = FormSchrift.ComboBoxSchatten.SelectedIndex
-            My.Settings.FontFrei2SchattenStärke = CType(FormSchrift.NumericUpDownSchatten.Value, Single)
+            My.Settings.FontFrei2SchattenStärke = FormSchrift.NumericUpDownSchatten.Value
             prg.createVisitenkarte()
         End If
     End Sub

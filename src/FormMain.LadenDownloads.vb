@@ -28,8 +28,6 @@ Partial Public Class FormMain
                 Stream = New IO.FileStream(dialog.FileName, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim reader As New IO.BinaryReader(Stream)
 
-                Dim intFarbeLoad As Int32
-
                 Dim fontName As String
 
                 Dim fontSize As Single
@@ -84,8 +82,7 @@ Partial Public Class FormMain
 
                 ' Colours are stored as a signed ARGB Int32, and FromArgb restores alpha too. For
                 ' example, -16777216 (&HFF000000) is opaque black.
-                intFarbeLoad = reader.ReadInt32
-                My.Settings.Hintergrundfarbe = Color.FromArgb(intFarbeLoad)
+                My.Settings.Hintergrundfarbe = Color.FromArgb(reader.ReadInt32)
 
                 My.Settings.Höhe = reader.ReadSingle
                 My.Settings.Homepage = reader.ReadString
@@ -108,10 +105,8 @@ Partial Public Class FormMain
                 My.Settings.Straße = reader.ReadString
                 My.Settings.Telefon = reader.ReadString
                 My.Settings.Textausrichtung = reader.ReadInt32
-                intFarbeLoad = reader.ReadInt32
-                My.Settings.FontFarbe = Color.FromArgb(intFarbeLoad)
-                intFarbeLoad = reader.ReadInt32
-                My.Settings.FontKleinFarbe = Color.FromArgb(intFarbeLoad)
+                My.Settings.FontFarbe = Color.FromArgb(reader.ReadInt32)
+                My.Settings.FontKleinFarbe = Color.FromArgb(reader.ReadInt32)
                 My.Settings.Textrand = reader.ReadSingle
                 My.Settings.ÜberdruckX = reader.ReadSingle
                 My.Settings.ÜberdruckY = reader.ReadSingle
@@ -126,16 +121,11 @@ Partial Public Class FormMain
                     ' branch.
                     If Len(strVersion) > 3 Then
                         My.Settings.HintergrundFile = reader.ReadString
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.HintergrundFarbüberlauf = Color.FromArgb(intFarbeLoad)
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFarbverlaufFarbe = Color.FromArgb(intFarbeLoad)
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontKleinFarbverlaufFarbe = Color.FromArgb(intFarbeLoad)
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontSchattenFarbe = Color.FromArgb(intFarbeLoad)
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontKleinSchattenFarbe = Color.FromArgb(intFarbeLoad)
+                        My.Settings.HintergrundFarbüberlauf = Color.FromArgb(reader.ReadInt32)
+                        My.Settings.FontFarbverlaufFarbe = Color.FromArgb(reader.ReadInt32)
+                        My.Settings.FontKleinFarbverlaufFarbe = Color.FromArgb(reader.ReadInt32)
+                        My.Settings.FontSchattenFarbe = Color.FromArgb(reader.ReadInt32)
+                        My.Settings.FontKleinSchattenFarbe = Color.FromArgb(reader.ReadInt32)
                         My.Settings.FontFarbverlaufRichtung = reader.ReadInt32
                         My.Settings.FontKleinFarbverlaufRichtung = reader.ReadInt32
                         My.Settings.FontSchattenRichtung = reader.ReadInt32
@@ -175,10 +165,8 @@ Partial Public Class FormMain
                             My.Settings.MusterFarbüberlaufRichtung = reader.ReadInt32
                             My.Settings.MusterFile = reader.ReadString
 
-                            intFarbeLoad = reader.ReadInt32
-                            My.Settings.MusterFarbüberlauf = Color.FromArgb(intFarbeLoad)
-                            intFarbeLoad = reader.ReadInt32
-                            My.Settings.MusterFarbe = Color.FromArgb(intFarbeLoad)
+                            My.Settings.MusterFarbüberlauf = Color.FromArgb(reader.ReadInt32)
+                            My.Settings.MusterFarbe = Color.FromArgb(reader.ReadInt32)
 
                         End If
                     Else
@@ -199,8 +187,7 @@ Partial Public Class FormMain
                         My.Settings.FreierText1 = reader.ReadString
                         My.Settings.FontFrei1PositionX = reader.ReadSingle
                         My.Settings.FontFrei1PositionY = reader.ReadSingle
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei1Farbe = Color.FromArgb(intFarbeLoad)
+                        My.Settings.FontFrei1Farbe = Color.FromArgb(reader.ReadInt32)
 
                         fs1 = FontStyle.Regular
                         fontName = reader.ReadString
@@ -217,10 +204,8 @@ Partial Public Class FormMain
 
                         My.Settings.FontFrei1 = New Font(fontName, fontSize, fs1)
 
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei1FarbverlaufFarbe = Color.FromArgb(intFarbeLoad)
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei1SchattenFarbe = Color.FromArgb(intFarbeLoad)
+                        My.Settings.FontFrei1FarbverlaufFarbe = Color.FromArgb(reader.ReadInt32)
+                        My.Settings.FontFrei1SchattenFarbe = Color.FromArgb(reader.ReadInt32)
                         My.Settings.FontFrei1FarbverlaufRichtung = reader.ReadInt32
                         My.Settings.FontFrei1SchattenRichtung = reader.ReadInt32
                         My.Settings.FontFrei1SchattenStärke = reader.ReadSingle
@@ -230,8 +215,7 @@ Partial Public Class FormMain
                         My.Settings.FreierText2 = reader.ReadString
                         My.Settings.FontFrei2PositionX = reader.ReadSingle
                         My.Settings.FontFrei2PositionY = reader.ReadSingle
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei2Farbe = Color.FromArgb(intFarbeLoad)
+                        My.Settings.FontFrei2Farbe = Color.FromArgb(reader.ReadInt32)
 
                         fs1 = FontStyle.Regular
                         fontName = reader.ReadString
@@ -248,10 +232,8 @@ Partial Public Class FormMain
 
                         My.Settings.FontFrei2 = New Font(fontName, fontSize, fs1)
 
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei2FarbverlaufFarbe = Color.FromArgb(intFarbeLoad)
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei2SchattenFarbe = Color.FromArgb(intFarbeLoad)
+                        My.Settings.FontFrei2FarbverlaufFarbe = Color.FromArgb(reader.ReadInt32)
+                        My.Settings.FontFrei2SchattenFarbe = Color.FromArgb(reader.ReadInt32)
                         My.Settings.FontFrei2FarbverlaufRichtung = reader.ReadInt32
                         My.Settings.FontFrei2SchattenRichtung = reader.ReadInt32
                         My.Settings.FontFrei2SchattenStärke = reader.ReadSingle
@@ -261,8 +243,7 @@ Partial Public Class FormMain
                         My.Settings.FreierText3 = reader.ReadString
                         My.Settings.FontFrei3PositionX = reader.ReadSingle
                         My.Settings.FontFrei3PositionY = reader.ReadSingle
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei3Farbe = Color.FromArgb(intFarbeLoad)
+                        My.Settings.FontFrei3Farbe = Color.FromArgb(reader.ReadInt32)
 
                         fs1 = FontStyle.Regular
                         fontName = reader.ReadString
@@ -279,10 +260,8 @@ Partial Public Class FormMain
 
                         My.Settings.FontFrei3 = New Font(fontName, fontSize, fs1)
 
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei3FarbverlaufFarbe = Color.FromArgb(intFarbeLoad)
-                        intFarbeLoad = reader.ReadInt32
-                        My.Settings.FontFrei3SchattenFarbe = Color.FromArgb(intFarbeLoad)
+                        My.Settings.FontFrei3FarbverlaufFarbe = Color.FromArgb(reader.ReadInt32)
+                        My.Settings.FontFrei3SchattenFarbe = Color.FromArgb(reader.ReadInt32)
                         My.Settings.FontFrei3FarbverlaufRichtung = reader.ReadInt32
                         My.Settings.FontFrei3SchattenRichtung = reader.ReadInt32
                         My.Settings.FontFrei3SchattenStärke = reader.ReadSingle
@@ -411,9 +390,6 @@ Partial Public Class FormMain
         Me.Cursor = Cursors.WaitCursor
 
         Try
-            Dim strAnzeige As String
-            strAnzeige = prg.PfadMuster & "SF_MusterKlein"
-
             For intCount = 1 To My.Settings.MusterMax
                 strDateiKlein = prg.PfadMuster & "SF_MusterKlein" & intCount.ToString("0000") & ".jpg"
                 strDateigross = prg.PfadMuster & "SF_Muster" & intCount.ToString("0000") & ".jpg"

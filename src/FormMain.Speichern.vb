@@ -220,7 +220,7 @@ Partial Public Class FormMain
                 Else
                     ' This writes a four-byte zero of the same width as the length prefix, so a
                     ' reader sees an empty image and stays aligned with the next block.
-                    sw.Write(CInt(0))
+                    sw.Write(0)
                 End If
 
                 byteArray = Nothing
@@ -233,7 +233,7 @@ Partial Public Class FormMain
                     sw.Write(byteArray.Length)
                     sw.Write(byteArray)
                 Else
-                    sw.Write(CInt(0))
+                    sw.Write(0)
                 End If
 
                 byteArray = Nothing
@@ -246,7 +246,7 @@ Partial Public Class FormMain
                     sw.Write(byteArray.Length)
                     sw.Write(byteArray)
                 Else
-                    sw.Write(CInt(0))
+                    sw.Write(0)
                 End If
 
 

@@ -326,8 +326,8 @@ Partial Public Class FormMain
         ' This converts control pixels to card millimetres: subtract the card offset, then divide
         ' by zoom and pixels per mm. Example: e.X 200, diffX 20, Zoom 2, mmX 3.78 gives 180 / 2 /
         ' 3.78 ≈ 23.8 mm.
-        Dim x As Single = (e.X - prg.diffX) / prg.Zoom / CType(prg.mmX, Single)
-        Dim y As Single = (e.Y - prg.diffY) / prg.Zoom / CType(prg.mmY, Single)
+        Dim x As Single = (e.X - prg.diffX) / prg.Zoom / prg.mmX
+        Dim y As Single = (e.Y - prg.diffY) / prg.Zoom / prg.mmY
 
         ' The press position is kept in millimetres because DoubleClick gets no coordinates.
         x_down = x
@@ -385,8 +385,8 @@ Partial Public Class FormMain
 
     Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
 
-        Dim x As Single = (e.X - prg.diffX) / prg.Zoom / CType(prg.mmX, Single)
-        Dim y As Single = (e.Y - prg.diffY) / prg.Zoom / CType(prg.mmY, Single)
+        Dim x As Single = (e.X - prg.diffX) / prg.Zoom / prg.mmX
+        Dim y As Single = (e.Y - prg.diffY) / prg.Zoom / prg.mmY
 
         ' Hover feedback is shown only while no button is pressed.
         If e.Button = Windows.Forms.MouseButtons.None Then
