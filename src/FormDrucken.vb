@@ -8,7 +8,6 @@ Public Class FormDrucken
         If My.Settings.DruckStart = 10 Or My.Settings.DruckStart = 30 Then
             Try
                 Dim myXmlDoc As New Xml.XmlDocument
-                'In Form Load:
                 Dim readerSettings As New Xml.XmlReaderSettings
                 readerSettings.DtdProcessing = Xml.DtdProcessing.Prohibit
                 ' Any download or parse failure is swallowed, which leaves NichtGezahlt unchanged.

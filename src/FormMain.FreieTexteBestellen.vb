@@ -1,9 +1,6 @@
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    'Wird vom Windows Form-Designer benötigt.
-
-
 #Region "Buttonclick Font Frei"
 
 

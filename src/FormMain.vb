@@ -13,29 +13,14 @@ Partial Public Class FormMain
     '==============================================================
 
     Dim x_merken, y_merken As Single
-    ''' <summary>
-    ''' These Single fields start at 0. Any difference taken before the first assignment is measured
-    ''' from the origin.
-    ''' </summary>
     Dim x_diff, y_diff As Single
     Dim x_down, y_down As Single
 
-    ''' <summary>
-    ''' Starts at 0 until it is set. Code that divides by it or loops up to it needs that case
-    ''' handled.
-    ''' </summary>
     Dim anzahlMusterbuttons As Integer
 
-    ''' <summary>
-    ''' filename starts as Nothing, not as an empty string. A check for an unset name has to cover
-    ''' Nothing, for example with String.IsNullOrEmpty.
-    ''' </summary>
     Dim filename As String
 
-    ''' <summary>
-    ''' This field stays Nothing unless something assigns it, so code that disposes it must test for
-    ''' Nothing first.
-    ''' </summary>
+    'Wird vom Windows Form-Designer benötigt.
     Private components As System.ComponentModel.IContainer
 
 End Class
