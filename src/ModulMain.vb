@@ -97,7 +97,7 @@ Module ModulMain
 
         'ein Vorschaubild je Schnitt für die Schnittleiste
         ReDim prg.Schnitt(100)
-        For i As Integer = 0 To 100
+        For i As Integer = 0 To prg.Schnitt.GetUpperBound(0)
             prg.Schnitt(i) = New Bitmap(85, 54)
             Dim gr As Graphics = Graphics.FromImage(prg.Schnitt(i))
             gr.Clear(Color.White)

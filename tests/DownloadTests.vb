@@ -67,13 +67,14 @@ Public Class DownloadTests
     Implements IClassFixture(Of Anbieter)
 
     Private Const Versionsdatei As String = "updates.example/download/version.xml"
+    Private Shared ReadOnly Installiert As String = WelnoVio.My.MySettings.Default.Programmversion
     Private ReadOnly anbieter As Anbieter
 
     Public Sub New(ByVal anbieter As Anbieter)
         Me.anbieter = anbieter
     End Sub
 
-    ''' <summary>version.xml as GetUpdate reads it, for Programmversion 5.03.</summary>
+    ''' <summary>version.xml as GetUpdate reads it.</summary>
     Private Shared Function Versionen(ByVal aktuell As String, ByVal upgrade As String) As Byte()
         Dim einstellungen = WelnoVio.My.MySettings.Default
         Dim element As String = einstellungen.Programmname & Split(einstellungen.Programmversion, ".")(0)
@@ -114,7 +115,7 @@ Public Class DownloadTests
                    Dim gesehen As New List(Of String)
                    Dim uhr As Timer = Schließe(Of FormUpdate)(gesehen)
                    Try
-                       anbieter.Lege(Versionsdatei, Versionen("5.03", "6.1"))
+                       anbieter.Lege(Versionsdatei, Versionen(Installiert, "6.1"))
                        Dim geprüft As Integer = anbieter.Geprüft
                        Dim form As FormMain = Nothing
                        For start As Integer = 1 To 4
@@ -129,7 +130,7 @@ Public Class DownloadTests
 
                        ' Shareware compares the upgrade version: a newer full version alone is no update.
                        ' Seen only when this fifth fetch of the run comes through as the first did.
-                       anbieter.Lege(Versionsdatei, Versionen("9.0", "5.03"))
+                       anbieter.Lege(Versionsdatei, Versionen("9.0", Installiert))
                        form = Ui.Starte(False)
                        Assert.Equal(3, gesehen.Count)
                        Assert.False(form.ButtonUpdate.Visible)
@@ -152,7 +153,7 @@ Public Class DownloadTests
                    ' Without the list GetUpdate fails and the update page is opened instead of the dialog.
                    form.NachUpdatesSuchenToolStripMenuItem.PerformClick()
                    Assert.Equal("", text)
-                   anbieter.Lege(Versionsdatei, Versionen("5.03", "6.1"))
+                   anbieter.Lege(Versionsdatei, Versionen(Installiert, "6.1"))
                    Try
                        form.NachUpdatesSuchenToolStripMenuItem.PerformClick()
                    Finally
@@ -168,7 +169,7 @@ Public Class DownloadTests
                    Dim gesehen As New List(Of String)
                    Dim uhr As Timer = Schließe(Of FormUpdate)(gesehen)
                    Try
-                       For Each fall As String() In {New String() {"5.03", "6.1", "True"}, New String() {"9.0", "5.03", "False"}}
+                       For Each fall As String() In {New String() {Installiert, "6.1", "True"}, New String() {"9.0", Installiert, "False"}}
                            anbieter.Lege(Versionsdatei, Versionen(fall(0), fall(1)))
                            Dim form = Ui.Starte()
                            WelnoVio.My.MyProject.Forms.FormInfo = Nothing

@@ -509,7 +509,7 @@ Public Class HauptfensterTests
                    Finally
                        IO.File.Delete(historie)
                    End Try
-                   Assert.Equal({WelnoVio.My.MySettings.Default.Programmname, "5.03", "Sharewareversion - das Programm ist nicht freigeschalten", "5.03 neue Muster"}, texte)
+                   Assert.Equal({Einst.Programmname, Einst.Programmversion, "Sharewareversion - das Programm ist nicht freigeschalten", "5.03 neue Muster"}, texte)
                End Sub)
     End Sub
 
